@@ -1,0 +1,452 @@
+<Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> _
+Partial Class Frm_Freq
+    Inherits System.Windows.Forms.Form
+
+    'Form 重写 Dispose，以清理组件列表。
+    <System.Diagnostics.DebuggerNonUserCode()> _
+    Protected Overrides Sub Dispose(ByVal disposing As Boolean)
+        Try
+            If disposing AndAlso components IsNot Nothing Then
+                components.Dispose()
+            End If
+        Finally
+            MyBase.Dispose(disposing)
+        End Try
+    End Sub
+
+    'Windows 窗体设计器所必需的
+    Private components As System.ComponentModel.IContainer
+
+    '注意: 以下过程是 Windows 窗体设计器所必需的
+    '可以使用 Windows 窗体设计器修改它。
+    '不要使用代码编辑器修改它。
+    <System.Diagnostics.DebuggerStepThrough()> _
+    Private Sub InitializeComponent()
+        Dim resources As System.ComponentModel.ComponentResourceManager = New System.ComponentModel.ComponentResourceManager(GetType(Frm_Freq))
+        Me.CheckBox101 = New System.Windows.Forms.CheckBox
+        Me.Panel101 = New System.Windows.Forms.Panel
+        Me.MyControl102 = New HMP300.MyControl
+        Me.MyControl101 = New HMP300.MyControl
+        Me.GroupBox5 = New System.Windows.Forms.GroupBox
+        Me.Pnl_Grop_1 = New System.Windows.Forms.Panel
+        Me.CheckBox102 = New System.Windows.Forms.CheckBox
+        Me.Panel102 = New System.Windows.Forms.Panel
+        Me.MyControl104 = New HMP300.MyControl
+        Me.MyControl103 = New HMP300.MyControl
+        Me.GroupBox2 = New System.Windows.Forms.GroupBox
+        Me.Panel2 = New System.Windows.Forms.Panel
+        Me.CheckBox103 = New System.Windows.Forms.CheckBox
+        Me.GroupBox4 = New System.Windows.Forms.GroupBox
+        Me.Panel103 = New System.Windows.Forms.Panel
+        Me.MyControl106 = New HMP300.MyControl
+        Me.MyControl105 = New HMP300.MyControl
+        Me.Panel6 = New System.Windows.Forms.Panel
+        Me.CheckBox104 = New System.Windows.Forms.CheckBox
+        Me.Panel104 = New System.Windows.Forms.Panel
+        Me.MyControl108 = New HMP300.MyControl
+        Me.MyControl107 = New HMP300.MyControl
+        Me.GroupBox3 = New System.Windows.Forms.GroupBox
+        Me.Panel4 = New System.Windows.Forms.Panel
+        Me.Panel8 = New System.Windows.Forms.Panel
+        Me.Panel1 = New System.Windows.Forms.Panel
+        Me.GroupBox6 = New System.Windows.Forms.GroupBox
+        Me.MyControl1 = New HMP300.MyControl
+        Me.Panel101.SuspendLayout()
+        Me.GroupBox5.SuspendLayout()
+        Me.Pnl_Grop_1.SuspendLayout()
+        Me.Panel102.SuspendLayout()
+        Me.GroupBox2.SuspendLayout()
+        Me.Panel2.SuspendLayout()
+        Me.GroupBox4.SuspendLayout()
+        Me.Panel103.SuspendLayout()
+        Me.Panel6.SuspendLayout()
+        Me.Panel104.SuspendLayout()
+        Me.GroupBox3.SuspendLayout()
+        Me.Panel4.SuspendLayout()
+        Me.Panel8.SuspendLayout()
+        Me.Panel1.SuspendLayout()
+        Me.GroupBox6.SuspendLayout()
+        Me.SuspendLayout()
+        '
+        'CheckBox101
+        '
+        resources.ApplyResources(Me.CheckBox101, "CheckBox101")
+        Me.CheckBox101.Checked = True
+        Me.CheckBox101.CheckState = System.Windows.Forms.CheckState.Checked
+        Me.CheckBox101.ForeColor = System.Drawing.Color.Blue
+        Me.CheckBox101.Name = "CheckBox101"
+        Me.CheckBox101.UseVisualStyleBackColor = True
+        '
+        'Panel101
+        '
+        Me.Panel101.Controls.Add(Me.MyControl102)
+        Me.Panel101.Controls.Add(Me.MyControl101)
+        resources.ApplyResources(Me.Panel101, "Panel101")
+        Me.Panel101.Name = "Panel101"
+        '
+        'MyControl102
+        '
+        Me.MyControl102.CName = "延时值"
+        Me.MyControl102.CNTScale = CType(1, Long)
+        Me.MyControl102.CNumIncrement = 1
+        Me.MyControl102.CNumMax = 3600
+        Me.MyControl102.CNumMin = 0
+        Me.MyControl102.CNumPoint = 0
+        Me.MyControl102.CNumRightMove = CType(0, Long)
+        Me.MyControl102.CRange = "(0-3600)s"
+        Me.MyControl102.CRangeRightMove = CType(5, Long)
+        Me.MyControl102.CTrackBarRightMove = CType(-18, Long)
+        Me.MyControl102.CTrackValue = CType(0, Long)
+        Me.MyControl102.CTrackValue_init = 0
+        Me.MyControl102.CUnit = "s"
+        Me.MyControl102.CUnit_init = "V"
+        Me.MyControl102.CViewStyle = HMP300.MyControl.CVType.显示时间
+        resources.ApplyResources(Me.MyControl102, "MyControl102")
+        Me.MyControl102.Name = "MyControl102"
+        '
+        'MyControl101
+        '
+        Me.MyControl101.CName = "阈值"
+        Me.MyControl101.CNTScale = CType(1, Long)
+        Me.MyControl101.CNumIncrement = 1
+        Me.MyControl101.CNumMax = 200
+        Me.MyControl101.CNumMin = 0
+        Me.MyControl101.CNumPoint = 0
+        Me.MyControl101.CNumRightMove = CType(0, Long)
+        Me.MyControl101.CRange = "(0-200)%"
+        Me.MyControl101.CRangeRightMove = CType(5, Long)
+        Me.MyControl101.CTrackBarRightMove = CType(-18, Long)
+        Me.MyControl101.CTrackValue = CType(0, Long)
+        Me.MyControl101.CTrackValue_init = 0
+        Me.MyControl101.CUnit = "%"
+        Me.MyControl101.CUnit_init = "Hz"
+        Me.MyControl101.CViewStyle = HMP300.MyControl.CVType.百分比显示
+        resources.ApplyResources(Me.MyControl101, "MyControl101")
+        Me.MyControl101.Name = "MyControl101"
+        '
+        'GroupBox5
+        '
+        Me.GroupBox5.Controls.Add(Me.Panel101)
+        Me.GroupBox5.Controls.Add(Me.CheckBox101)
+        resources.ApplyResources(Me.GroupBox5, "GroupBox5")
+        Me.GroupBox5.Name = "GroupBox5"
+        Me.GroupBox5.TabStop = False
+        '
+        'Pnl_Grop_1
+        '
+        Me.Pnl_Grop_1.Controls.Add(Me.GroupBox5)
+        resources.ApplyResources(Me.Pnl_Grop_1, "Pnl_Grop_1")
+        Me.Pnl_Grop_1.Name = "Pnl_Grop_1"
+        '
+        'CheckBox102
+        '
+        resources.ApplyResources(Me.CheckBox102, "CheckBox102")
+        Me.CheckBox102.Checked = True
+        Me.CheckBox102.CheckState = System.Windows.Forms.CheckState.Checked
+        Me.CheckBox102.ForeColor = System.Drawing.Color.Blue
+        Me.CheckBox102.Name = "CheckBox102"
+        Me.CheckBox102.UseVisualStyleBackColor = True
+        '
+        'Panel102
+        '
+        Me.Panel102.Controls.Add(Me.MyControl104)
+        Me.Panel102.Controls.Add(Me.MyControl103)
+        resources.ApplyResources(Me.Panel102, "Panel102")
+        Me.Panel102.Name = "Panel102"
+        '
+        'MyControl104
+        '
+        Me.MyControl104.CName = "延时值"
+        Me.MyControl104.CNTScale = CType(1, Long)
+        Me.MyControl104.CNumIncrement = 1
+        Me.MyControl104.CNumMax = 3600
+        Me.MyControl104.CNumMin = 0
+        Me.MyControl104.CNumPoint = 0
+        Me.MyControl104.CNumRightMove = CType(0, Long)
+        Me.MyControl104.CRange = "(0-3600)s"
+        Me.MyControl104.CRangeRightMove = CType(5, Long)
+        Me.MyControl104.CTrackBarRightMove = CType(-18, Long)
+        Me.MyControl104.CTrackValue = CType(0, Long)
+        Me.MyControl104.CTrackValue_init = 0
+        Me.MyControl104.CUnit = "s"
+        Me.MyControl104.CUnit_init = "V"
+        Me.MyControl104.CViewStyle = HMP300.MyControl.CVType.显示时间
+        resources.ApplyResources(Me.MyControl104, "MyControl104")
+        Me.MyControl104.Name = "MyControl104"
+        '
+        'MyControl103
+        '
+        Me.MyControl103.CName = "阈值"
+        Me.MyControl103.CNTScale = CType(1, Long)
+        Me.MyControl103.CNumIncrement = 1
+        Me.MyControl103.CNumMax = 200
+        Me.MyControl103.CNumMin = 0
+        Me.MyControl103.CNumPoint = 0
+        Me.MyControl103.CNumRightMove = CType(0, Long)
+        Me.MyControl103.CRange = "(0-200)%"
+        Me.MyControl103.CRangeRightMove = CType(5, Long)
+        Me.MyControl103.CTrackBarRightMove = CType(-18, Long)
+        Me.MyControl103.CTrackValue = CType(0, Long)
+        Me.MyControl103.CTrackValue_init = 0
+        Me.MyControl103.CUnit = "%"
+        Me.MyControl103.CUnit_init = "Hz"
+        Me.MyControl103.CViewStyle = HMP300.MyControl.CVType.百分比显示
+        resources.ApplyResources(Me.MyControl103, "MyControl103")
+        Me.MyControl103.Name = "MyControl103"
+        '
+        'GroupBox2
+        '
+        Me.GroupBox2.Controls.Add(Me.Panel102)
+        Me.GroupBox2.Controls.Add(Me.CheckBox102)
+        resources.ApplyResources(Me.GroupBox2, "GroupBox2")
+        Me.GroupBox2.Name = "GroupBox2"
+        Me.GroupBox2.TabStop = False
+        '
+        'Panel2
+        '
+        Me.Panel2.Controls.Add(Me.GroupBox2)
+        resources.ApplyResources(Me.Panel2, "Panel2")
+        Me.Panel2.Name = "Panel2"
+        '
+        'CheckBox103
+        '
+        resources.ApplyResources(Me.CheckBox103, "CheckBox103")
+        Me.CheckBox103.Checked = True
+        Me.CheckBox103.CheckState = System.Windows.Forms.CheckState.Checked
+        Me.CheckBox103.ForeColor = System.Drawing.Color.Blue
+        Me.CheckBox103.Name = "CheckBox103"
+        Me.CheckBox103.UseVisualStyleBackColor = True
+        '
+        'GroupBox4
+        '
+        Me.GroupBox4.Controls.Add(Me.Panel103)
+        Me.GroupBox4.Controls.Add(Me.CheckBox103)
+        resources.ApplyResources(Me.GroupBox4, "GroupBox4")
+        Me.GroupBox4.Name = "GroupBox4"
+        Me.GroupBox4.TabStop = False
+        '
+        'Panel103
+        '
+        Me.Panel103.Controls.Add(Me.MyControl106)
+        Me.Panel103.Controls.Add(Me.MyControl105)
+        resources.ApplyResources(Me.Panel103, "Panel103")
+        Me.Panel103.Name = "Panel103"
+        '
+        'MyControl106
+        '
+        Me.MyControl106.CName = "延时值"
+        Me.MyControl106.CNTScale = CType(1, Long)
+        Me.MyControl106.CNumIncrement = 1
+        Me.MyControl106.CNumMax = 3600
+        Me.MyControl106.CNumMin = 0
+        Me.MyControl106.CNumPoint = 0
+        Me.MyControl106.CNumRightMove = CType(0, Long)
+        Me.MyControl106.CRange = "(0-3600)s"
+        Me.MyControl106.CRangeRightMove = CType(5, Long)
+        Me.MyControl106.CTrackBarRightMove = CType(-18, Long)
+        Me.MyControl106.CTrackValue = CType(0, Long)
+        Me.MyControl106.CTrackValue_init = 0
+        Me.MyControl106.CUnit = "s"
+        Me.MyControl106.CUnit_init = "V"
+        Me.MyControl106.CViewStyle = HMP300.MyControl.CVType.显示时间
+        resources.ApplyResources(Me.MyControl106, "MyControl106")
+        Me.MyControl106.Name = "MyControl106"
+        '
+        'MyControl105
+        '
+        Me.MyControl105.CName = "阈值"
+        Me.MyControl105.CNTScale = CType(1, Long)
+        Me.MyControl105.CNumIncrement = 1
+        Me.MyControl105.CNumMax = 200
+        Me.MyControl105.CNumMin = 0
+        Me.MyControl105.CNumPoint = 0
+        Me.MyControl105.CNumRightMove = CType(0, Long)
+        Me.MyControl105.CRange = "(0-200)%"
+        Me.MyControl105.CRangeRightMove = CType(5, Long)
+        Me.MyControl105.CTrackBarRightMove = CType(-18, Long)
+        Me.MyControl105.CTrackValue = CType(0, Long)
+        Me.MyControl105.CTrackValue_init = 0
+        Me.MyControl105.CUnit = "%"
+        Me.MyControl105.CUnit_init = "Hz"
+        Me.MyControl105.CViewStyle = HMP300.MyControl.CVType.百分比显示
+        resources.ApplyResources(Me.MyControl105, "MyControl105")
+        Me.MyControl105.Name = "MyControl105"
+        '
+        'Panel6
+        '
+        Me.Panel6.Controls.Add(Me.GroupBox4)
+        resources.ApplyResources(Me.Panel6, "Panel6")
+        Me.Panel6.Name = "Panel6"
+        '
+        'CheckBox104
+        '
+        resources.ApplyResources(Me.CheckBox104, "CheckBox104")
+        Me.CheckBox104.Checked = True
+        Me.CheckBox104.CheckState = System.Windows.Forms.CheckState.Checked
+        Me.CheckBox104.ForeColor = System.Drawing.Color.Blue
+        Me.CheckBox104.Name = "CheckBox104"
+        Me.CheckBox104.UseVisualStyleBackColor = True
+        '
+        'Panel104
+        '
+        Me.Panel104.Controls.Add(Me.MyControl108)
+        Me.Panel104.Controls.Add(Me.MyControl107)
+        resources.ApplyResources(Me.Panel104, "Panel104")
+        Me.Panel104.Name = "Panel104"
+        '
+        'MyControl108
+        '
+        Me.MyControl108.CName = "延时值"
+        Me.MyControl108.CNTScale = CType(1, Long)
+        Me.MyControl108.CNumIncrement = 1
+        Me.MyControl108.CNumMax = 3600
+        Me.MyControl108.CNumMin = 0
+        Me.MyControl108.CNumPoint = 0
+        Me.MyControl108.CNumRightMove = CType(0, Long)
+        Me.MyControl108.CRange = "(0-3600)s"
+        Me.MyControl108.CRangeRightMove = CType(5, Long)
+        Me.MyControl108.CTrackBarRightMove = CType(-18, Long)
+        Me.MyControl108.CTrackValue = CType(0, Long)
+        Me.MyControl108.CTrackValue_init = 0
+        Me.MyControl108.CUnit = "s"
+        Me.MyControl108.CUnit_init = "V"
+        Me.MyControl108.CViewStyle = HMP300.MyControl.CVType.显示时间
+        resources.ApplyResources(Me.MyControl108, "MyControl108")
+        Me.MyControl108.Name = "MyControl108"
+        '
+        'MyControl107
+        '
+        Me.MyControl107.CName = "阈值"
+        Me.MyControl107.CNTScale = CType(1, Long)
+        Me.MyControl107.CNumIncrement = 1
+        Me.MyControl107.CNumMax = 200
+        Me.MyControl107.CNumMin = 0
+        Me.MyControl107.CNumPoint = 0
+        Me.MyControl107.CNumRightMove = CType(0, Long)
+        Me.MyControl107.CRange = "(0-200)%"
+        Me.MyControl107.CRangeRightMove = CType(5, Long)
+        Me.MyControl107.CTrackBarRightMove = CType(-18, Long)
+        Me.MyControl107.CTrackValue = CType(0, Long)
+        Me.MyControl107.CTrackValue_init = 0
+        Me.MyControl107.CUnit = "%"
+        Me.MyControl107.CUnit_init = "Hz"
+        Me.MyControl107.CViewStyle = HMP300.MyControl.CVType.百分比显示
+        resources.ApplyResources(Me.MyControl107, "MyControl107")
+        Me.MyControl107.Name = "MyControl107"
+        '
+        'GroupBox3
+        '
+        Me.GroupBox3.Controls.Add(Me.Panel104)
+        Me.GroupBox3.Controls.Add(Me.CheckBox104)
+        resources.ApplyResources(Me.GroupBox3, "GroupBox3")
+        Me.GroupBox3.Name = "GroupBox3"
+        Me.GroupBox3.TabStop = False
+        '
+        'Panel4
+        '
+        Me.Panel4.Controls.Add(Me.GroupBox3)
+        resources.ApplyResources(Me.Panel4, "Panel4")
+        Me.Panel4.Name = "Panel4"
+        '
+        'Panel8
+        '
+        resources.ApplyResources(Me.Panel8, "Panel8")
+        Me.Panel8.Controls.Add(Me.Panel4)
+        Me.Panel8.Controls.Add(Me.Panel6)
+        Me.Panel8.Controls.Add(Me.Panel2)
+        Me.Panel8.Controls.Add(Me.Pnl_Grop_1)
+        Me.Panel8.Controls.Add(Me.Panel1)
+        Me.Panel8.Name = "Panel8"
+        '
+        'Panel1
+        '
+        Me.Panel1.Controls.Add(Me.GroupBox6)
+        resources.ApplyResources(Me.Panel1, "Panel1")
+        Me.Panel1.Name = "Panel1"
+        '
+        'GroupBox6
+        '
+        Me.GroupBox6.Controls.Add(Me.MyControl1)
+        resources.ApplyResources(Me.GroupBox6, "GroupBox6")
+        Me.GroupBox6.ForeColor = System.Drawing.Color.Blue
+        Me.GroupBox6.Name = "GroupBox6"
+        Me.GroupBox6.TabStop = False
+        '
+        'MyControl1
+        '
+        Me.MyControl1.CName = "发电额定频率"
+        Me.MyControl1.CNTScale = CType(10, Long)
+        Me.MyControl1.CNumIncrement = 1
+        Me.MyControl1.CNumMax = 60
+        Me.MyControl1.CNumMin = 50
+        Me.MyControl1.CNumPoint = 1
+        Me.MyControl1.CNumRightMove = CType(0, Long)
+        Me.MyControl1.CRange = "(50.0-60.0)Hz"
+        Me.MyControl1.CRangeRightMove = CType(0, Long)
+        Me.MyControl1.CTrackBarRightMove = CType(-16, Long)
+        Me.MyControl1.CTrackValue = CType(500, Long)
+        Me.MyControl1.CTrackValue_init = 0
+        Me.MyControl1.CUnit = "Hz"
+        Me.MyControl1.CUnit_init = "CUnit_init"
+        Me.MyControl1.CViewStyle = HMP300.MyControl.CVType.正常显示
+        resources.ApplyResources(Me.MyControl1, "MyControl1")
+        Me.MyControl1.Name = "MyControl1"
+        '
+        'Frm_Freq
+        '
+        Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.None
+        resources.ApplyResources(Me, "$this")
+        Me.Controls.Add(Me.Panel8)
+        Me.Name = "Frm_Freq"
+        Me.Panel101.ResumeLayout(False)
+        Me.GroupBox5.ResumeLayout(False)
+        Me.GroupBox5.PerformLayout()
+        Me.Pnl_Grop_1.ResumeLayout(False)
+        Me.Panel102.ResumeLayout(False)
+        Me.GroupBox2.ResumeLayout(False)
+        Me.GroupBox2.PerformLayout()
+        Me.Panel2.ResumeLayout(False)
+        Me.GroupBox4.ResumeLayout(False)
+        Me.GroupBox4.PerformLayout()
+        Me.Panel103.ResumeLayout(False)
+        Me.Panel6.ResumeLayout(False)
+        Me.Panel104.ResumeLayout(False)
+        Me.GroupBox3.ResumeLayout(False)
+        Me.GroupBox3.PerformLayout()
+        Me.Panel4.ResumeLayout(False)
+        Me.Panel8.ResumeLayout(False)
+        Me.Panel1.ResumeLayout(False)
+        Me.GroupBox6.ResumeLayout(False)
+        Me.ResumeLayout(False)
+
+    End Sub
+    Friend WithEvents CheckBox101 As System.Windows.Forms.CheckBox
+    Friend WithEvents MyControl102 As HMP300.MyControl
+    Friend WithEvents Panel101 As System.Windows.Forms.Panel
+    Friend WithEvents MyControl101 As HMP300.MyControl
+    Friend WithEvents GroupBox5 As System.Windows.Forms.GroupBox
+    Friend WithEvents Pnl_Grop_1 As System.Windows.Forms.Panel
+    Friend WithEvents CheckBox102 As System.Windows.Forms.CheckBox
+    Friend WithEvents MyControl104 As HMP300.MyControl
+    Friend WithEvents MyControl103 As HMP300.MyControl
+    Friend WithEvents Panel102 As System.Windows.Forms.Panel
+    Friend WithEvents GroupBox2 As System.Windows.Forms.GroupBox
+    Friend WithEvents Panel2 As System.Windows.Forms.Panel
+    Friend WithEvents CheckBox103 As System.Windows.Forms.CheckBox
+    Friend WithEvents MyControl106 As HMP300.MyControl
+    Friend WithEvents MyControl105 As HMP300.MyControl
+    Friend WithEvents GroupBox4 As System.Windows.Forms.GroupBox
+    Friend WithEvents Panel103 As System.Windows.Forms.Panel
+    Friend WithEvents Panel6 As System.Windows.Forms.Panel
+    Friend WithEvents CheckBox104 As System.Windows.Forms.CheckBox
+    Friend WithEvents MyControl108 As HMP300.MyControl
+    Friend WithEvents MyControl107 As HMP300.MyControl
+    Friend WithEvents Panel104 As System.Windows.Forms.Panel
+    Friend WithEvents GroupBox3 As System.Windows.Forms.GroupBox
+    Friend WithEvents Panel4 As System.Windows.Forms.Panel
+    Friend WithEvents Panel8 As System.Windows.Forms.Panel
+    Friend WithEvents Panel1 As System.Windows.Forms.Panel
+    Friend WithEvents GroupBox6 As System.Windows.Forms.GroupBox
+    Friend WithEvents MyControl1 As HMP300.MyControl
+
+End Class
