@@ -233,8 +233,6 @@ Partial Public Class FrmMain
 
         fr.Text = TextStr
         fr.AutoScroll = True
-        fr.AutoSize = True
-        fr.AutoSizeMode = AutoSizeMode.GrowAndShrink
         fr.MdiParent = Me
         fr.ControlBox = False
         fr.WindowState = FormWindowState.Maximized
@@ -643,8 +641,6 @@ Partial Public Class FrmMain
                     Me.Label1.Text = "数据校准"
                     Me.Text = InitValue(0)
                     fr.AutoScroll = True
-                    fr.AutoSize = True
-                    fr.AutoSizeMode = AutoSizeMode.GrowAndShrink
                     fr.MdiParent = Me
                     fr.ControlBox = False
                     fr.WindowState = FormWindowState.Maximized
@@ -707,8 +703,6 @@ Partial Public Class FrmMain
                     Me.Label1.Text = "Data Adjust"
                     Me.Text = InitValue(0)
                     fr.AutoScroll = True
-                    fr.AutoSize = True
-                    fr.AutoSizeMode = AutoSizeMode.GrowAndShrink
                     fr.MdiParent = Me
                     fr.ControlBox = False
                     fr.WindowState = FormWindowState.Maximized
@@ -827,6 +821,8 @@ Partial Public Class FrmMain
     ''' Adjust node is added only while unlocked.
     ''' </summary>
     Sub TreeLanguage()
+        ' Mono selects a neighbour (and raises AfterSelect) when Clear removes the selected node.
+        Me.TreeView1.SelectedNode = Nothing
         If InitValue(1) = 0 Then
             Me.TreeView1.Nodes.Clear()
             Me.TreeView1.BeginUpdate()
@@ -888,6 +884,7 @@ Partial Public Class FrmMain
     ''' carry the calibration tag.
     ''' </summary>
     Sub TreeLanguage_RPU560()
+        Me.TreeView1.SelectedNode = Nothing
         Me.TreeView1.Nodes.Clear()
         Me.TreeView1.BeginUpdate()
         If InitValue(1) = 0 Then

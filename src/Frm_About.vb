@@ -1,0 +1,3 @@
+Public Class Frm_About
+    Inherits System.Windows.Forms.Form
+End Class

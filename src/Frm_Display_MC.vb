@@ -1,0 +1,3 @@
+Public Class Frm_Display_MC
+    Inherits System.Windows.Forms.Form
+End Class

@@ -1,0 +1,3 @@
+Public Class InPW
+    Inherits System.Windows.Forms.Form
+End Class

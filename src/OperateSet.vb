@@ -1,0 +1,3 @@
+Public Class OperateSet
+    Inherits System.Windows.Forms.Form
+End Class
