@@ -16,7 +16,7 @@ Module Program
     Sub Main(ByVal args() As String)
         For Each line In IO.File.ReadAllLines(args(1))
             Dim kv = line.Split("="c)
-            If kv.Length = 2 Then Image(Slot(CInt(kv(0)))) = CUShort(kv(1))
+            If kv.Length = 2 AndAlso Not line.StartsWith("#") Then Image(Slot(CInt(kv(0)))) = CUShort(kv(1))
         Next
         Dim port As New SerialPort(args(0), 9600, Parity.None, 8, StopBits.Two) With {.ReadTimeout = 50}
         port.Open()
