@@ -36,7 +36,7 @@ Public Class PageTests
     ''' <summary>A value for the slot that differs from slot to slot and fits the control.</summary>
     Private Shared Function Sample(ByVal c As Control, ByVal slot As Integer, ByVal pass As Integer) As Integer
         If TypeOf c Is CheckBox Then Return (slot + pass) Mod 2
-        If TypeOf c Is ComboBox Then Return 1 + pass
+        If TypeOf c Is ComboBox Then Return (slot + pass) Mod CType(c, ComboBox).Items.Count
         Return CObj(c).TrackBar1.Minimum + slot + pass
     End Function
 
@@ -49,6 +49,8 @@ Public Class PageTests
     <InlineData(1052672, "MyControl1:49 CheckBox101:50 MyControl101:51 MyControl102:52 CheckBox102:53 MyControl103:54 MyControl104:55 CheckBox103:56 MyControl105:57 MyControl106:58 CheckBox104:59 MyControl107:60 MyControl108:61")>
     <InlineData(1056768, "MyControl2:22 MyControl1:23 CheckBox101:27 MyControl101:28 MyControl102:29 CheckBox102:30 MyControl103:31 MyControl104:32")>
     <InlineData(1060864, "MyControl1:24 CheckBox101:33 MyControl101:34 MyControl102:35 CheckBox102:36 MyControl103:37 MyControl104:38 CheckBox103:39 MyControl105:40 MyControl106:41 CheckBox104:42 MyControl107:43 MyControl108:44")>
+    <InlineData(1064960, "ComboBox1:65 ComboBox2:66 ComboBox3:69 ComboBox4:70 ComboBox5:73 ComboBox6:74 ComboBox7:77 ComboBox8:78")>
+    <InlineData(1069056, "MyControl1:82 ComboBox1:83 MyControl2:84 ComboBox2:85")>
     Public Sub PageReadsAndWritesItsSlots(ByVal tag As Integer, ByVal map As String)
         Ui.Run(Sub()
                    Dim page = OpenPage(tag)
