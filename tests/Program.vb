@@ -22,4 +22,16 @@ Public Module Program
         End If
         Return f
     End Function
+
+    ''' <summary>
+    ''' Runs the main timer's first two steps, as after the start: the port is opened and the
+    ''' module's configuration read into ModConfig.
+    ''' </summary>
+    Public Sub Connect()
+        ModAddr = 1
+        WorkNum = 0
+        Module_Main()
+        Module_Main()
+        Assert.Equal(2, CInt(WorkNum))
+    End Sub
 End Module

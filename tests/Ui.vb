@@ -3,9 +3,9 @@ Imports System.Threading
 ''' <summary>
 ''' Runs test bodies on one thread with a message loop, as the program's own UI thread, so the
 ''' default form instances, the forms timers and the modal dialogs behave as in the program.
-''' Message boxes are answered with MsgAnswer and their texts kept in Messages; other modal
-''' dialogs are handed to the next entry of Dialogs. An exception thrown on that thread outside
-''' the body (a timer tick, a paint) fails the test.
+''' The topmost modal dialog is answered: a message box with MsgAnswer (its text is kept in
+''' Messages), any other dialog by the next entry of Dialogs. An exception thrown on that thread
+''' outside the body (a timer tick, a paint) fails the test.
 ''' </summary>
 Public Module Ui
     Public Messages As New List(Of String)
@@ -41,15 +41,16 @@ Public Module Ui
     End Sub
 
     Private Sub Answerer_Tick(ByVal sender As Object, ByVal e As EventArgs) Handles Answerer.Tick
-        For Each f As Form In Application.OpenForms.Cast(Of Form)().ToList()
-            If Not f.Modal OrElse Not f.Visible Then Continue For
-            If f.GetType().Name = "MessageBoxForm" Then
-                Messages.Add(f.GetType().GetField("msgbox_text", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).GetValue(f))
-                f.DialogResult = MsgAnswer
-            ElseIf Dialogs.Count > 0 Then
-                Dialogs.Dequeue()(f)
-            End If
-        Next
+        Dim top = Application.OpenForms.Cast(Of Form)().LastOrDefault(Function(f) f.Modal AndAlso f.Visible)
+        If top Is Nothing Then Return
+        If top.GetType().Name = "MessageBoxForm" Then
+            Messages.Add(top.GetType().GetField("msgbox_text", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).GetValue(top))
+            top.DialogResult = MsgAnswer
+        ElseIf Dialogs.Count > 0 Then
+            ' Run after this tick, so a message box the answer opens is answered by a later tick.
+            Dim answer = Dialogs.Dequeue()
+            top.BeginInvoke(Sub() answer(top))
+        End If
     End Sub
 
     ''' <summary>Pumps messages for the given time, so timers tick.</summary>
