@@ -30,7 +30,11 @@ Module Program
             End Try
             If frame.Count = 8 Then
                 Dim reply = Answer(frame.ToArray())
-                If reply IsNot Nothing Then port.Write(reply, 0, reply.Length)
+                If reply IsNot Nothing Then
+                    ' Answers after the time request and reply take on the line (11 bits a byte).
+                    Threading.Thread.Sleep((8 + reply.Length) * 11 * 1000 \ port.BaudRate)
+                    port.Write(reply, 0, reply.Length)
+                End If
                 frame.Clear()
             End If
         Loop
