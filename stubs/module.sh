@@ -23,6 +23,7 @@ stop_pid() {
 }
 
 start() {
+    stop
     mkdir -p "$run"
     gcc -shared -fPIC -O2 -o "$shim" "$here/ptyshim.c" -ldl
     dotnet build "$here/ModuleStandIn" -o "$run/module" -v q -nologo > "$run/build.log" || { cat "$run/build.log"; exit 1; }

@@ -59,6 +59,16 @@ Public Class LinkTests
                End Sub)
     End Sub
 
+    ''' <summary>
+    ''' Writes a word of the stand-in between two polls, as the main timer never runs one
+    ''' exchange inside another.
+    ''' </summary>
+    Private Shared Sub SetWord(ByVal f As FrmMain, ByVal register As UShort, ByVal value As UShort)
+        f.TmrMain.Enabled = False
+        Assert.True(ReadWriteData(1, 6, register, value))
+        f.TmrMain.Enabled = True
+    End Sub
+
     <Fact>
     Public Sub PollingShowsTheLinkAndTheAlarmLabel()
         Ui.Run(Sub()
@@ -70,10 +80,10 @@ Public Class LinkTests
                        Assert.Equal(Info(info_Text.已连接), f.ToolStripStatusLabel2.Text)
                        Assert.Equal(500US, RealTimeData(18))
                        ' Word 0: bit 1 warns, bit 2 trips, and a trip wins over a warning.
-                       ReadWriteData(ModAddr, 6, 0, 2)
+                       SetWord(f, 0, 2)
                        Ui.Pump(1200)
                        Assert.Equal(Info(info_Text.警告报警), f.ToolStripStatusLabel6.Text)
-                       ReadWriteData(ModAddr, 6, 0, 6)
+                       SetWord(f, 0, 6)
                        Ui.Pump(1200)
                        Assert.Equal(Info(info_Text.跳闸报警), f.ToolStripStatusLabel6.Text)
                        ModAddr = 9
