@@ -65,8 +65,8 @@ Module Initial_Value
             GetActionName(index + 14) = "Reserved"
             GetActionName(index + 15) = "Reserved"
             ' Each block is 16 slots, and every "index += 16" moves to the next one: trips at 16,
-            ' warnings at 32, reserved blocks at 48, 64 and 80, outputs at 96, reserved at 112.
-            ' The values ActionType assigns rely on these starts.
+            ' warnings at 32, reserved blocks at 48, 64 and 80, outputs at 112 (status word 7, as in
+            ' the Chinese table), reserved at 128. The values ActionType assigns rely on these starts.
             index = 16
             GetActionName(index + 0) = "Over Volt Trip"
             GetActionName(index + 1) = "Under Volt Trip"
@@ -152,8 +152,8 @@ Module Initial_Value
             GetActionName(index + 13) = "Reserved"
             GetActionName(index + 14) = "Reserved"
             GetActionName(index + 15) = "Reserved"
-            index += 16
-            ' Outputs start at slot 96, the sixth block. Only the first four slots are named.
+            index += 32
+            ' Skips the reserved block of word 6: outputs start at slot 112 (word 7). Only four are named.
             GetActionName(index + 0) = "Output 1"
             GetActionName(index + 1) = "Output 2"
             GetActionName(index + 2) = "Output 3"
@@ -577,7 +577,7 @@ Module Initial_Value
             index += 1
         Next
         index = 48
-        ' All remaining slots from 48 to 143, including the output block at 96, get "5".
+        ' All remaining slots from 48 to 143, including the output block at 112, get "5".
         For i = index To 143
             ActionType(index) = "5"
             index += 1
