@@ -382,7 +382,7 @@ Public Class Frm_Calibrate_VoltCurrent
         If Not Define.ComCmd.WriteJZData = 0 Then
             Exit Sub
         End If
-        ReDim Define.JZDataBuf(3)
+        ReDim Define.JZDataBuf(2)
         Try
             ' Uses the same ×10 scaling and index pairs as Button25 to Button27.
             Define.JZDataBuf(0) = CUShort(NumericUpDown25.Value * 10 * RXishu.Sensor(24) / RValue.Sensor(24))   'A相 
