@@ -1,0 +1,163 @@
+''' <summary>
+''' Options, Language and Help menus, the side panel, the exit and Init.ini, through the main form.
+''' </summary>
+Public Class MenuTests
+    <Fact>
+    Public Sub LanguageSwitchesMenusTreeAndMessages()
+        Ui.Run(Sub()
+                   Dim f = Program.Main()
+                   Try
+                       f.英文EnglishToolStripMenuItem.PerformClick()
+                       Assert.Equal("&File", f.FileMenu.Text)
+                       Assert.Equal("Edit Config", f.TreeView1.Nodes(0).Text)
+                       Assert.Equal("COM OK", Info(info_Text.已连接))
+                       Assert.True(f.英文ToolStripMenuItem.Checked)
+                   Finally
+                       f.简体中文ToolStripMenuItem.PerformClick()
+                   End Try
+                   Assert.Equal("文件(&F)", f.FileMenu.Text)
+                   Assert.Equal("模块配置", f.TreeView1.Nodes(0).Text)
+                   Assert.Equal("0", InitValue(1))
+               End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub ModelSwitchRebuildsTheTree()
+        Ui.Run(Sub()
+                   Dim f = Program.Main()
+                   Try
+                       f.RPU560MenuItem.PerformClick()
+                       Assert.Equal("RPU560", InitValue(0))
+                       Assert.Equal(1077248, CInt(f.TreeView1.Nodes(0).Tag))
+                       Assert.Equal(3, f.TreeView1.Nodes(0).Nodes.Count)
+                   Finally
+                       f.HSM300MenuItem.PerformClick()
+                   End Try
+                   Assert.Equal(1048576, CInt(f.TreeView1.Nodes(0).Tag))
+                   Assert.True(f.HSM300MenuItem.Checked AndAlso Not f.RPU560MenuItem.Checked)
+               End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub SidePanelCollapsesAndExpands()
+        Ui.Run(Sub()
+                   Dim f = Program.Main()
+                   Dim hover = GetType(Control).GetMethod("OnMouseEnter", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic)
+                   Dim width = f.Panel1.Width
+                   ' "<" collapses the panel to the tools strip.
+                   f.Button2.PerformClick()
+                   Assert.Equal(22, f.Panel1.Width)
+                   Assert.False(f.Panel3.Visible)
+                   ' Hovering the strip opens it for a while; a click elsewhere folds it again.
+                   hover.Invoke(f.Button3, {EventArgs.Empty})
+                   Assert.Equal(width, f.Panel1.Width)
+                   Assert.True(f.Panel3.Visible)
+                   f.Label1_Click()
+                   Assert.Equal(22, f.Panel1.Width)
+                   ' ">" on the opened panel keeps it open.
+                   hover.Invoke(f.Button3, {EventArgs.Empty})
+                   Assert.Equal(">", f.Button2.Text)
+                   f.Button2.PerformClick()
+                   f.Label1_Click()
+                   Assert.Equal(width, f.Panel1.Width)
+                   Assert.True(f.Panel3.Visible)
+                   Assert.Equal("<", f.Button2.Text)
+               End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub AboutShowsProductAndVersion()
+        Ui.Run(Sub()
+                   Dim f = Program.Main()
+                   Dim shown As String = Nothing
+                   Ui.Dialogs.Enqueue(Sub(d)
+                                          shown = String.Join("|", d.Controls.OfType(Of Label)().Select(Function(l) l.Text).OrderBy(Function(t) t))
+                                          CType(d.AcceptButton, Button).PerformClick()
+                                      End Sub)
+                   f.AboutToolStripMenuItem.PerformClick()
+                   Assert.Equal("HMP300|HMP300 1.0.0.1|版本: V1.0.0.1", shown)
+               End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub HelpOpensTheHelpFileOfTheLanguage()
+        Ui.Run(Sub()
+                   Dim f = Program.Main()
+                   ' Mono hands the file to a help viewer; without one it says so in a message.
+                   Ui.Messages.Clear()
+                   f.ContentsToolStripMenuItem.PerformClick()
+                   Assert.Contains("Help_CN.chm", Ui.Messages.Single())
+               End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub OnlineUpdateFindsTheNewerVersionAndOpensItsDownload()
+        Ui.Run(Sub()
+                   Dim f = Program.Main()
+                   ' The vendor page stand-in (stubs/site, through http_proxy) offers V1100.
+                   Assert.Equal("V1100", f.GetPage("http://www.vendor.example/ziliao.html"))
+                   Dim log = Environment.GetEnvironmentVariable("EXPLORER_LOG")
+                   IO.File.Delete(log)
+                   Ui.Messages.Clear()
+                   f.在线更新ToolStripMenuItem.PerformClick()
+                   Assert.Contains("最新版本:V1100", Ui.Messages.Single())
+                   Dim until = Date.Now.AddSeconds(5)
+                   While Not IO.File.Exists(log) AndAlso Date.Now < until
+                       Ui.Pump(100)
+                   End While
+                   Assert.Equal("http://www.vendor.example/soft/shuomingshu/SCM101V1100.rar", IO.File.ReadAllText(log).Trim())
+               End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub ClosingAsksAndSavesInitIni()
+        Ui.Run(Sub()
+                   Dim f = Program.Main()
+                   Dim ini = IO.Path.Combine(Application.StartupPath, "Init.ini")
+                   Dim saved = CType(InitValue.Clone(), String())
+                   Dim pw = CType(OperatePW.Clone(), String(,))
+                   Try
+                       ' Cancel keeps the program running, but the settings are saved first.
+                       OperatePW(0, 0) = "a" : OperatePW(0, 1) = "b" : OperatePW(1, 0) = "c"
+                       Ui.MsgAnswer = DialogResult.Cancel
+                       Ui.Messages.Clear()
+                       f.Close()
+                       Assert.Equal({Info(info_Text.退出)}, Ui.Messages)
+                       Assert.True(f.Visible)
+                       Assert.Equal({"模块=HMP300", "语言=0", "端口=" & InitValue(2), "波特率=" & InitValue(3), "技术员1=a", "技术员2=b", "工程师=c"}, IO.File.ReadAllLines(ini))
+                       ' ReadInitValue reads them back by position, and a language it does not know as English.
+                       OperatePW(0, 0) = "" : OperatePW(0, 1) = "" : OperatePW(1, 0) = ""
+                       ReadInitValue()
+                       Assert.Equal({"a", "b", "c"}, {OperatePW(0, 0), OperatePW(0, 1), OperatePW(1, 0)})
+                       IO.File.WriteAllLines(ini, {"Module=HMP300", "Languange=7", "COM=x", "Baud Rate=9600", "Technician1=", "Technician2=", "Engineer="})
+                       ReadInitValue()
+                       Assert.Equal("1", InitValue(1))
+                   Finally
+                       Ui.MsgAnswer = DialogResult.OK
+                       saved.CopyTo(InitValue, 0)
+                       OperatePW = pw
+                       IO.File.Delete(ini)
+                   End Try
+               End Sub)
+    End Sub
+End Class
+
+Public Class ControlTests
+    <Fact>
+    Public Sub MyConAdjustWorksOnAForm()
+        Ui.Run(Sub()
+                   Using host As New Form
+                       Dim c As New MyConAdjust With {.CName = "UAB", .CRange = "(0-500)V"}
+                       host.Controls.Add(c)
+                       host.Show()
+                       Dim clicked = False
+                       AddHandler c.myButton1_Click, Sub() clicked = True
+                       c.CTrackValue = 380
+                       Assert.Equal(380D, c.NumericUpDown1.Value)
+                       Assert.Equal("写入", c.Button1.Text)
+                       c.Button1.PerformClick()
+                       Assert.True(clicked)
+                   End Using
+               End Sub)
+    End Sub
+End Class
