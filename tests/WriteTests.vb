@@ -21,6 +21,17 @@ Public Class WriteTests
         End Try
     End Function
 
+    ''' <summary>
+    ''' Connects as after the start, with the monitoring page open (it owns no configuration word,
+    ''' so it keeps none of them) and IndataConfig equal to what the module holds.
+    ''' </summary>
+    Private Shared Function Connected() As UShort()
+        PageTests.OpenPage(1114112)
+        Program.Connect()
+        ModConfig.CopyTo(IndataConfig, 0)
+        Return CType(ModConfig.Clone(), UShort())
+    End Function
+
     ''' <summary>Runs the write request as the Write button leaves it for the main timer.</summary>
     Private Shared Sub WriteRequest()
         ComCmd.WConfig = True
@@ -31,12 +42,7 @@ Public Class WriteTests
     <Fact>
     Public Sub WriteSendsOnlyChangedWordsToTheirRegisters()
         Ui.Run(Sub()
-                   ' The monitoring page owns no configuration word, so it keeps none of them.
-                   PageTests.OpenPage(1114112)
-                   Program.Connect()
-                   Dim before = ModuleConfig()
-                   before.CopyTo(ModConfig, 0)
-                   before.CopyTo(IndataConfig, 0)
+                   Dim before = Connected()
                    ' Index 30 is register 1208, 50 is 1101, 70 is 1405 and 85 is 1304.
                    Dim changed = New Integer() {30, 50, 70, 85}
                    For Each i In changed
@@ -65,12 +71,7 @@ Public Class WriteTests
     <Fact>
     Public Sub WrongPasswordWritesNothing()
         Ui.Run(Sub()
-                   ' The monitoring page owns no configuration word, so it keeps none of them.
-                   PageTests.OpenPage(1114112)
-                   Program.Connect()
-                   Dim before = ModuleConfig()
-                   before.CopyTo(ModConfig, 0)
-                   before.CopyTo(IndataConfig, 0)
+                   Dim before = Connected()
                    IndataConfig(1) = before(1) + 1
                    OperatePW(1, 0) = "eng" : OperatePW(0, 0) = "t1" : OperatePW(0, 1) = "t2" : OperatePower = 0
                    Password("wrong")
