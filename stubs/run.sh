@@ -3,7 +3,7 @@
 #   the module on /dev/ttyUSB0 (module.sh; LD_PRELOAD shim, MONO_IOMAP=all),
 #   the printer (printer.sh, cups with a PDF queue),
 #   the vendor's page (site/, served by Python's http.server as http_proxy on 127.0.0.1:8380),
-#   explorer.exe (bin/, on PATH; it records the URLs it gets in $EXPLORER_LOG).
+#   explorer.exe (explorer/, on PATH; it records the URLs it gets in $EXPLORER_LOG).
 #   run.sh CMD...
 set -euo pipefail
 here=$(cd "$(dirname "$0")" && pwd)
@@ -11,5 +11,5 @@ here=$(cd "$(dirname "$0")" && pwd)
 python3 -m http.server --bind 127.0.0.1 8380 --directory "$here/site" > /dev/null 2>&1 &
 web=$!
 trap 'kill $web' EXIT
-export http_proxy=http://127.0.0.1:8380 PATH=$here/bin:$PATH EXPLORER_LOG=${EXPLORER_LOG:-$here/.run/explorer.log}
+export http_proxy=http://127.0.0.1:8380 PATH=$here/explorer:$PATH EXPLORER_LOG=${EXPLORER_LOG:-$here/.run/explorer.log}
 "$here/module.sh" run "$@"
