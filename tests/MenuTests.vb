@@ -94,7 +94,7 @@ Public Class MenuTests
     Public Sub OnlineUpdateFindsTheNewerVersionAndOpensItsDownload()
         Ui.Run(Sub()
                    Dim f = Program.Main()
-                   ' The vendor page stand-in (stubs/site, through http_proxy) offers V1100.
+                   ' The vendor page stand-in (stubs/site, through HTTP_PROXY) offers V1100.
                    Assert.Equal("V1100", f.GetPage("http://www.vendor.example/ziliao.html"))
                    Dim log = Environment.GetEnvironmentVariable("EXPLORER_LOG")
                    IO.File.Delete(log)
