@@ -5,7 +5,8 @@
 #   the vendor's page (site/, served by Python's http.server as HTTP_PROXY on 127.0.0.1:8380;
 #   upper case, which Mono honours and NuGet does not: NuGet sends its own requests through
 #   http_proxy and would then fail to restore),
-#   explorer.exe (explorer/, on PATH; it records the URLs it gets in $EXPLORER_LOG).
+#   explorer.exe (explorer/, on PATH; it records the URLs it gets in $EXPLORER_LOG),
+#   the help viewer for Help > Contents (Debian's xchm, as MONO_HELP_VIEWER).
 #   run.sh CMD...
 set -euo pipefail
 here=$(cd "$(dirname "$0")" && pwd)
@@ -13,5 +14,5 @@ here=$(cd "$(dirname "$0")" && pwd)
 python3 -m http.server --bind 127.0.0.1 8380 --directory "$here/site" > /dev/null 2>&1 &
 web=$!
 trap 'kill $web' EXIT
-export HTTP_PROXY=http://127.0.0.1:8380 PATH=$here/explorer:$PATH EXPLORER_LOG=${EXPLORER_LOG:-$here/.run/explorer.log}
+export HTTP_PROXY=http://127.0.0.1:8380 MONO_HELP_VIEWER=xchm PATH=$here/explorer:$PATH EXPLORER_LOG=${EXPLORER_LOG:-$here/.run/explorer.log}
 "$here/module.sh" run "$@"

@@ -83,10 +83,29 @@ Public Class MenuTests
     Public Sub HelpOpensTheHelpFileOfTheLanguage()
         Ui.Run(Sub()
                    Dim f = Program.Main()
-                   ' Mono hands the file to a help viewer; without one it says so in a message.
-                   Ui.Messages.Clear()
-                   f.ContentsToolStripMenuItem.PerformClick()
-                   Assert.Contains("Help_CN.chm", Ui.Messages.Single())
+                   ' Mono hands the file to MONO_HELP_VIEWER; here the explorer.exe stand-in records it
+                   ' instead of opening a viewer window.
+                   Dim viewer = Environment.GetEnvironmentVariable("MONO_HELP_VIEWER")
+                   Dim log = Environment.GetEnvironmentVariable("EXPLORER_LOG")
+                   IO.File.Delete(log)
+                   Environment.SetEnvironmentVariable("MONO_HELP_VIEWER", "explorer.exe")
+                   Try
+                       f.ContentsToolStripMenuItem.PerformClick()
+                       f.英文EnglishToolStripMenuItem.PerformClick()
+                       f.ContentsToolStripMenuItem.PerformClick()
+                       Dim until = Date.Now.AddSeconds(5)
+                       While Not (IO.File.Exists(log) AndAlso IO.File.ReadAllLines(log).Length = 2) AndAlso Date.Now < until
+                           Ui.Pump(100)
+                       End While
+                   Finally
+                       Environment.SetEnvironmentVariable("MONO_HELP_VIEWER", viewer)
+                       f.简体中文ToolStripMenuItem.PerformClick()
+                   End Try
+                   Dim names = {"Help_CN.chm", "Help_US.chm"}
+                   Assert.Equal(names.Select(Function(n) IO.Path.Combine(Application.StartupPath, n)), IO.File.ReadAllLines(log))
+                   ' Under the test host the start path is the host's; the build puts the files beside HMP300.exe.
+                   Dim programDir = IO.Path.GetDirectoryName(New Uri(GetType(FrmMain).Assembly.CodeBase).LocalPath)
+                   Assert.All(names, Sub(n) Assert.True(IO.File.Exists(IO.Path.Combine(programDir, n)), n))
                End Sub)
     End Sub
 
