@@ -270,7 +270,19 @@ Partial Public Class FrmMain
             ' Toggles the Data Adjust node under the third group. PNodeIndex = 2 with ChildIndex =
             ' 1 marks it present, and the tree builders check that pair to keep the node when the
             ' tree is rebuilt.
-            If TreeView1.Nodes(2).Nodes.Count > 1 Then
+            If InitValue(0) = "RPU560" Then
+                ' The RPU560 tree holds the whole third group only while unlocked, so it is rebuilt
+                ' from the toggled pair, and its last group is selected.
+                If PNodeIndex = 2 And ChildIndex = 1 Then
+                    ChildIndex = 0
+                    PNodeIndex = 0
+                Else
+                    ChildIndex = 1
+                    PNodeIndex = 2
+                End If
+                TreeLanguage_RPU560()
+                TreeView1.SelectedNode() = TreeView1.Nodes(TreeView1.Nodes.Count - 1)
+            ElseIf TreeView1.Nodes(2).Nodes.Count > 1 Then
                 ChildIndex = 0
                 PNodeIndex = 0
                 TreeView1.Nodes(2).Nodes.Item(1).Remove()

@@ -30,6 +30,16 @@ Public Class MenuTests
                        Assert.Equal("RPU560", InitValue(0))
                        Assert.Equal(1077248, CInt(f.TreeView1.Nodes(0).Tag))
                        Assert.Equal(3, f.TreeView1.Nodes(0).Nodes.Count)
+                       ' Ctrl+J then Ctrl+Z adds the calibration group, which this tree holds only
+                       ' while unlocked, and opens it; the same keys take it away again.
+                       Dim keys = f.GetType().GetMethod("FrmMain_KeyPress", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic)
+                       For i = 1 To 2
+                           Dim count = f.TreeView1.Nodes.Count
+                           keys.Invoke(f, {f, New KeyPressEventArgs(Chr(10))})
+                           keys.Invoke(f, {f, New KeyPressEventArgs(Chr(26))})
+                           Assert.Equal(5 - count, f.TreeView1.Nodes.Count)
+                           If count = 2 Then Assert.Equal("Frm_Calibrate_VoltCurrent", f.fr.Name)
+                       Next
                    Finally
                        f.HSM300MenuItem.PerformClick()
                    End Try
