@@ -358,7 +358,7 @@ Public Class MyConAdjust
         TrackBar1.Value = _numMin * _ntScale
 
         '获取NumericUpDown1的位置
-        NumLeft = NumericUpDown1.Left
+        NumLeft = NumericUpDown1.Left - Me._cNumRightMove
 
     End Sub
 
@@ -388,11 +388,11 @@ Public Class MyConAdjust
     Private Sub TrackBar1_ValueChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TrackBar1.ValueChanged
         Try
             ' Slider to number box: with scale 10, a slider value of 23 gives 2.3. The number box
-            ' handler then raises myTrackBar1_ValueChanged. No event follows when the number box
-            ' already holds that value.
-            NumericUpDown1.Value = CDbl(TrackBar1.Value) / _ntScale
+            ' handler then raises myTrackBar1_ValueChanged, so the slider's value is recorded
+            ' first. No event follows when the number box already holds that value.
             '滑块的实际值记录
             _trackValue = TrackBar1.Value
+            NumericUpDown1.Value = CDbl(TrackBar1.Value) / _ntScale
         Catch myExc As Exception
             MsgBox(myExc.ToString())
         End Try

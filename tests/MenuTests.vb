@@ -183,6 +183,11 @@ Public Class ControlTests
                        AddHandler c.myButton1_Click, Sub() clicked = True
                        c.CTrackValue = 380
                        Assert.Equal(380D, c.NumericUpDown1.Value)
+                       ' A listener of the change reads the value the slider was moved to.
+                       Dim seen As Long
+                       AddHandler c.myTrackBar1_ValueChange, Sub() seen = c.CTrackValue
+                       c.TrackBar1.Value = 200
+                       Assert.Equal(200L, seen)
                        Assert.Equal("写入", c.Button1.Text)
                        c.Button1.PerformClick()
                        Assert.True(clicked)
