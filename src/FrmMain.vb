@@ -306,10 +306,11 @@ Partial Public Class FrmMain
     Private Sub FrmMain_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Dim selectModle As String = System.Diagnostics.Process.GetCurrentProcess.ProcessName '获取要检测的进程名
         Dim NumSum As Integer = System.Diagnostics.Process.GetProcessesByName(selectModle).Length
-        ' A second running process with the same name closes this form.
+        ' A second running process with the same name ends this one at once, before Init.ini is
+        ' read, so its closing does not save empty settings over the first one's.
         If NumSum > 1 Then
             MsgBox(Common.Info(info_Text.是否打开此应用程序))
-            Close()
+            End
         End If
         selectModle = Nothing
         NumSum = Nothing
@@ -657,10 +658,10 @@ Partial Public Class FrmMain
                     fr.ControlBox = False
                     fr.WindowState = FormWindowState.Maximized
                     fr.Show()
+                Else
+                    Me.TreeView1.Nodes(0).Expand()
+                    Me.TreeView1.SelectedNode() = Me.TreeView1.Nodes(0)
                 End If
-
-                Me.TreeView1.Nodes(0).Expand()
-                Me.TreeView1.SelectedNode() = Me.TreeView1.Nodes(0)
             End If
 
             ' Reapplies the collapsed or expanded side panel after the language change.
@@ -719,10 +720,10 @@ Partial Public Class FrmMain
                     fr.ControlBox = False
                     fr.WindowState = FormWindowState.Maximized
                     fr.Show()
+                Else
+                    Me.TreeView1.Nodes(0).Expand()
+                    Me.TreeView1.SelectedNode() = Me.TreeView1.Nodes(0)
                 End If
-
-                Me.TreeView1.Nodes(0).Expand()
-                Me.TreeView1.SelectedNode() = Me.TreeView1.Nodes(0)
             End If
             If tools_bool Then
                 Me.Panel3.Visible = False
@@ -1019,9 +1020,9 @@ Partial Public Class FrmMain
                 ' becomes "1.2".
                 If Version1 < verStr.Substring(1, Len(verStr) - 1) Then
                     If InitValue(1) = 0 Then
-                        block = MsgBox("当前版本:V" & Version1 & ControlChars.NewLine & "最新版本:" & verStr & ControlChars.NewLine & "您确定要更新吗?", MsgBoxStyle.OkOnly)
+                        block = MsgBox("当前版本:V" & Version1 & ControlChars.NewLine & "最新版本:" & verStr & ControlChars.NewLine & "您确定要更新吗?", MsgBoxStyle.OkCancel)
                     ElseIf InitValue(1) = 1 Then
-                        block = MsgBox("Current Version:V" & Version1 & ControlChars.NewLine & "Latest Version:" & verStr & ControlChars.NewLine & "Are you sure you want to update it?", MsgBoxStyle.OkOnly)
+                        block = MsgBox("Current Version:V" & Version1 & ControlChars.NewLine & "Latest Version:" & verStr & ControlChars.NewLine & "Are you sure you want to update it?", MsgBoxStyle.OkCancel)
                     End If
                     If block = MsgBoxResult.Ok Then
                         ' verStr goes into the shell command line only if it holds nothing but
@@ -1364,9 +1365,9 @@ Partial Public Class FrmMain
         linesPerPage = CUInt(2 * CInt(ev.MarginBounds.Height / printFont.GetHeight(ev.Graphics)))
         '计算出总页数   
         If InitValue(0) = "HMP300" Then
-            ' Rounds up with -Int(-x), using a fixed 1000 (HMP300) or 40 lines rather than the
-            ' file's real length. Example: 1000 / 112 = 8.93, giving 9 pages.
-            totalPages = CUInt(-Int(Val(-1000) / linesPerPage))
+            ' Rounds up with -Int(-x), using a fixed 92 (HMP300: the type line and 91 values) or
+            ' 40 lines. Example: 92 / 112 = 0.82, giving 1 page.
+            totalPages = CUInt(-Int(Val(-92) / linesPerPage))
         Else
             totalPages = CUInt(-Int(Val(-40) / linesPerPage))
         End If
