@@ -165,8 +165,9 @@ err_Init:
                 ' A function 3 reply is address, function code, byte count, 2 bytes per word, then
                 ' 2 CRC bytes, so I * 2 + 5 bytes. For example, 22 words give 49 bytes with data
                 ' in bytes 3 to 46. bz is the offset of the first data byte. A caller-supplied
-                ' ByteNum is taken as the full reply length.
-                If ByteNum = 0 Then
+                ' ByteNum is taken as the full reply length. Functions 5 and 6 are set here again
+                ' on a retry, when ByteNum already holds their reply length.
+                If ByteNum = 0 Or FunNum = 5 Or FunNum = 6 Then
                     If FunNum = 3 Then
                         ByteNum = I * 2 + 5
                         DataNum = ByteNum - 5
