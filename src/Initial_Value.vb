@@ -428,6 +428,8 @@ Module Initial_Value
             GetName(index + 5) = "Reserved"
             GetName(index + 6) = "Reserved"
             GetName(index + 7) = "Reserved"
+            GetName(index + 8) = "Reserved"
+            GetName(index + 9) = "Reserved"
         End If
     End Sub
 

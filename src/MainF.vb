@@ -301,8 +301,8 @@ Module MainF
                         Else
                             InData.CopyTo(ModConfig, 0)
                             Config_To_String(1)
+                            MsgBox(Info(ParaSet.info_Text.模块配置写入完成), MsgBoxStyle.Information, Info(ParaSet.info_Text.提示))
                         End If
-                        MsgBox(Info(ParaSet.info_Text.模块配置写入完成), MsgBoxStyle.Information, Info(ParaSet.info_Text.提示))
                     Else
                         MsgBox(Info(ParaSet.info_Text.写入数据失败), MsgBoxStyle.Information, Info(ParaSet.info_Text.提示))
                     End If
