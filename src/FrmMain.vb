@@ -1061,11 +1061,12 @@ Partial Public Class FrmMain
         Dim verRegex As Regex = New Regex(RegexStr, RegexOptions.Multiline)
 
         Dim lineStr As String = ""
+        Dim httpResponse As HttpWebResponse = Nothing
         Try
             Dim httpRequest As HttpWebRequest = CType(WebRequest.Create(uUrl), HttpWebRequest)
             httpRequest.Method = "GET"
 
-            Dim httpResponse As HttpWebResponse = CType(httpRequest.GetResponse(), HttpWebResponse)
+            httpResponse = CType(httpRequest.GetResponse(), HttpWebResponse)
             httpRequest.KeepAlive = False
 
             Dim pageReader As New StreamReader(httpResponse.GetResponseStream(), System.Text.Encoding.GetEncoding("GB2312"))
@@ -1083,12 +1084,14 @@ Partial Public Class FrmMain
                     lineStr = ""
                 End If
             End While
-            httpResponse.Close()
             NetErr = False
             Return lineStr
         Catch ex As Exception
             NetErr = True
             Return lineStr
+        Finally
+            ' Closing the response also closes the stream that pageReader reads.
+            If httpResponse IsNot Nothing Then httpResponse.Close()
         End Try
 
     End Function
