@@ -99,23 +99,23 @@ err_Init:
 
             ' Only the first block aborts the read. A failure in a later block only skips its
             ' progress step, and the result is still True.
-            If Not ReadWriteData(ModAddr, 3, 1000, 22, 0) Then Exit Function  '读模式配置地址  1000-->22
+            If Not ReadWriteData(ModAddr, 3, VoltAddr, Config_Volt.总数, 0) Then Exit Function  '读模式配置地址  1000-->22
             ' The progress bar moves only when this read is not part of a configuration write.
             If Not ComCmd.WConfig Then FrmMain.ToolStripProgressBar1.Value = 20
 
-            If ReadWriteData(ModAddr, 3, &H4B0, 27, 0) Then   '1200----->27
+            If ReadWriteData(ModAddr, 3, CurrentAddr, Config_Current.总数, 0) Then   '1200----->27
                 If Not ComCmd.WConfig Then FrmMain.ToolStripProgressBar1.Value = 40
             End If
 
-            If ReadWriteData(ModAddr, 3, &H44C, 16, 0) Then '1100---->16
+            If ReadWriteData(ModAddr, 3, FreqAddr, Config_Freq.总数, 0) Then '1100---->16
                 If Not ComCmd.WConfig Then FrmMain.ToolStripProgressBar1.Value = 60
             End If
 
-            If ReadWriteData(ModAddr, 3, &H578, 16, 0) Then  '1400--->16
+            If ReadWriteData(ModAddr, 3, OutputAddr, Config_Output.总数, 0) Then  '1400--->16
                 If Not ComCmd.WConfig Then FrmMain.ToolStripProgressBar1.Value = 80
             End If
 
-            If ReadWriteData(ModAddr, 3, &H514, 10, 0) Then  '1300---->10
+            If ReadWriteData(ModAddr, 3, ModuleAddr, Config_Module.总数, 0) Then  '1300---->10
                 If Not ComCmd.WConfig Then FrmMain.ToolStripProgressBar1.Value = 100
             End If
 
@@ -279,16 +279,16 @@ err_Init:
                         ReDim Preserve InData(90)
 
                         Select Case StartAddr
-                            Case 1000 '1000---->0
+                            Case VoltAddr '1000---->0
                                 data = 0
-                            Case &H4B0 '1200---->22
-                                data = 22
-                            Case &H44C '1100---->49
-                                data = 49
-                            Case &H578 '1400--->65
-                                data = 65
-                            Case &H514 '1300---->81
-                                data = 81
+                            Case CurrentAddr '1200---->22
+                                data = CONFIG_PY1
+                            Case FreqAddr '1100---->49
+                                data = CONFIG_PY2
+                            Case OutputAddr '1400--->65
+                                data = CONFIG_PY4
+                            Case ModuleAddr '1300---->81
+                                data = CONFIG_PY5
 
                             Case Else
                                 ReDim Preserve InData(ByteNum - 1)

@@ -97,7 +97,7 @@ Partial Public Class FrmMain
                         If j > HMP300config Then
                             ' Only the first 91 values are kept. Extra entries are still counted
                             ' in i but dropped.
-                            If i < 91 Then
+                            If i < CONFIG_PYMAX Then
                                 IndataConfig(i) = LTrim(Config_Str)
                             End If
                             i += 1
@@ -126,10 +126,10 @@ Partial Public Class FrmMain
                         FileSystem.Input(result, Config_Str)
                         Config_Str = Config_Str.Substring(Config_Str.IndexOf("=") + 1)
                         If j > HMP300config Then
-                            If i < 91 Then
+                            If i < CONFIG_PYMAX Then
                                 ' RPU560 values go into IndataConfig from index 91 upward, so the
                                 ' two models share one array without overlap.
-                                IndataConfig(i + 91) = LTrim(Config_Str)
+                                IndataConfig(i + CONFIG_PYMAX) = LTrim(Config_Str)
                             End If
                             i += 1
                         Else
@@ -770,7 +770,7 @@ Partial Public Class FrmMain
             End If
             If InitValue(0) = "HMP300" Then
                 For index = 0 To 90
-                    If index < 91 Then
+                    If index < CONFIG_PYMAX Then
                         Print(ConfigFiles, GetName(index) & " = " & IndataConfig(index) & vbCrLf)
                     End If
                 Next
@@ -1167,7 +1167,7 @@ Partial Public Class FrmMain
                     Else
                         temp = GetName(j) & "=" & IndataConfig(j)
                     End If
-                    If j < 91 Then
+                    If j < CONFIG_PYMAX Then
                         c = j
                     Else
                         Continue For

@@ -53,7 +53,7 @@ Public Class Frm_Calibrate_DateTime
             ' split into 4464 and 1.
             JZDataBuf(0) = Convert.ToUInt16(NumericUpDown2.Value * 10 Mod 65536)
             JZDataBuf(1) = Convert.ToUInt16(Int(NumericUpDown2.Value * 10 / 65536))
-            ComCmd.WriteJZData = 9018
+            ComCmd.WriteJZData = CompanyJZAddr1
             WorkNum = 8
         End If
     End Sub

@@ -207,7 +207,7 @@ Public Class Frm_Calibrate_VoltCurrent
                     ''如果直接使用小数的话会损失精度
                     ''钳表单相和三相的实际值可能不一致，导致计算差异值范围过大：单相2%（UJZ测量值）左右，三相5%左右
                     Define.JZDataBuf(0) = CUShort(NumericUpDown7.Value * RXishu.Sensor(6) / RValue.Sensor(6))   'A相 
-                    Define.ComCmd.WriteJZData = 9000
+                    Define.ComCmd.WriteJZData = Mod_Enum.CompanyJZAddr
                 Case "Button8" ' b
                     Define.JZDataBuf(0) = CUShort(NumericUpDown8.Value * RXishu.Sensor(7) / RValue.Sensor(7))   'B相  
                     Define.ComCmd.WriteJZData = 9001
@@ -315,7 +315,7 @@ Public Class Frm_Calibrate_VoltCurrent
             Define.JZDataBuf(3) = 1000 ' N相               
             Define.JZDataBuf(4) = 1000 ' 钳A                
             Define.JZDataBuf(5) = 1000 ' 钳B   
-            Define.ComCmd.WriteJZData = 9000
+            Define.ComCmd.WriteJZData = Mod_Enum.CompanyJZAddr
             Define.WorkNum = 8
         Catch ex As Exception
             MsgBox(Common.Info(ParaSet.info_Text.误差太大_不能写入), MsgBoxStyle.Information, Common.Info(ParaSet.info_Text.提示))
@@ -340,7 +340,7 @@ Public Class Frm_Calibrate_VoltCurrent
             Define.JZDataBuf(5) = CUShort(NumericUpDown12.Value * RXishu.Sensor(11) / RValue.Sensor(11))     ' 钳B     
             ' The code is set before the range loop but after all six conversions. A throw above
             ' leaves it at 0, and a failed range check clears it again.
-            Define.ComCmd.WriteJZData = 9000
+            Define.ComCmd.WriteJZData = Mod_Enum.CompanyJZAddr
 
             ' All six factors must pass before anything is sent. One bad channel refuses the whole
             ' group.

@@ -3,7 +3,7 @@ Public Class Frm_Current
     ''' Register offsets below are relative to this base. For example, the rated current is at 22 +
     ''' 1 = 23 and the second stage's delay is at 22 + 10 = 32.
     ''' </summary>
-    Dim Start_Add As Integer = 22 'Start address
+    Dim Start_Add As Integer = CONFIG_PY1 'Start address
 
     Private Sub Frm_Load_EnabledChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.EnabledChanged
         ' Flag 1 reloads the controls from the table and flag 2 stores them back. The flag is

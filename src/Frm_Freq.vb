@@ -4,7 +4,7 @@ Public Class Frm_Freq
     ''' each stage takes three registers (switch, threshold, delay), so the page uses registers 49
     ''' to 61.
     ''' </summary>
-    Dim Start_Add As Integer = 49 '起始地址
+    Dim Start_Add As Integer = CONFIG_PY2 '起始地址
     Private Sub Frm_Load_EnabledChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.EnabledChanged
         ' A flag of 1 loads and 2 saves. The flag is cleared afterwards, so a later enable change
         ' does nothing until the flag is set again.

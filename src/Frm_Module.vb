@@ -3,7 +3,7 @@ Public Class Frm_Module
     ''' Base of the module block (Config_Module): 81 module type, 82 address, 83 CAN baud rate, 84
     ''' password, 85 language, then reserved words. The type and the reserved words are left alone.
     ''' </summary>
-    Dim Start_Add As Integer = 81
+    Dim Start_Add As Integer = CONFIG_PY5
 
     '父窗体修改控件可见性，执行此过程，将子窗体数据读取显示，实现实时更新
     Private Sub Frm_Module_EnabledChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.EnabledChanged

@@ -3,7 +3,7 @@ Public Class Frm_Output
     ''' Base of the output block in the configuration table. Output n takes four slots from
     ''' 65 + 4*(n-1): function, output type and two reserved words, which this page leaves alone.
     ''' </summary>
-    Dim Start_Add As Integer = 65
+    Dim Start_Add As Integer = CONFIG_PY4
 
     '父窗体修改控件可见性，执行此过程，将子窗体数据读取显示，实现实时更新
     Private Sub Frm_Output_EnabledChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.EnabledChanged

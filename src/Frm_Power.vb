@@ -4,7 +4,7 @@ Public Class Frm_Power
     ''' and delay are at 22+11+3(k-1), +1 and +2 (stage 1: 33, 34, 35; stage 4: 42, 43, 44).
     ''' ReadValue and WriteValue must use the same offsets.
     ''' </summary>
-    Dim Start_Add As Integer = 22
+    Dim Start_Add As Integer = CONFIG_PY1
     ''' <summary>
     ''' Enabling or disabling the form acts as a command: flag 1 reloads and flag 2 saves.
     ''' </summary>

@@ -231,7 +231,7 @@ Module Initial_Value
             GetName(index + 21) = "保留"
 
             '--------------------1-------------------------
-            index = 22
+            index = CONFIG_PY1
             ' This group spans 27 slots (22 to 48), so the next group starts at 49.
             GetName(index + 0) = "电流互感器变比"
 
@@ -270,7 +270,7 @@ Module Initial_Value
             GetName(index + 25) = "保留"
             GetName(index + 26) = "保留"
             '--------------------2-------------------------
-            index = 49
+            index = CONFIG_PY2
             ' This group spans 16 slots (49 to 64), ending just before the outputs at 65.
             GetName(index + 0) = "额定频率(Hz)"
             GetName(index + 1) = "过频警告使能"
@@ -291,8 +291,8 @@ Module Initial_Value
             GetName(index + 15) = "保留"
 
             '--------------------3-------------------------
-            index = 65
-            index = 65
+            index = CONFIG_PY3
+            index = CONFIG_PY4
             ' Each output gets four consecutive slots at 65 + 4*i. For example, output 3 (i = 2)
             ' uses 73 to 76. The A and B labels are identical for every output, so only their slot
             ' tells them apart.
@@ -303,7 +303,7 @@ Module Initial_Value
                 GetName(index + 4 * i + 3) = "B列输出"
             Next
             '--------------------4-------------------------
-            index = 81
+            index = CONFIG_PY5
 
 
             GetName(index + 0) = "模块类型"
@@ -351,7 +351,7 @@ Module Initial_Value
 
 
             '--------------------1-------------------------
-            index = 22
+            index = CONFIG_PY1
             GetName(index + 0) = "CT Primary(/5)"
 
             GetName(index + 1) = "Full Load Rating(A)"
@@ -387,7 +387,7 @@ Module Initial_Value
             GetName(index + 25) = "Reserved"
             GetName(index + 26) = "Reserved"
             '--------------------2-------------------------
-            index = 49
+            index = CONFIG_PY2
             GetName(index + 0) = "Rated Frequency(Hz)"
             GetName(index + 1) = "Over Frequency Warn Enable "
             GetName(index + 2) = "Over Frequency Warn Value "
@@ -405,8 +405,8 @@ Module Initial_Value
             GetName(index + 14) = "Reserved"
             GetName(index + 15) = "Reserved"
             '--------------------3-------------------------
-            index = 65
-            index = 65
+            index = CONFIG_PY3
+            index = CONFIG_PY4
             For i As Integer = 0 To 3
                 GetName(index + 4 * i + 0) = "Output " & (i + 1) & " Config"
                 GetName(index + 4 * i + 1) = "Output " & (i + 1) & " Delay"
@@ -414,7 +414,7 @@ Module Initial_Value
                 GetName(index + 4 * i + 3) = "B Output"
             Next
             '--------------------4-------------------------
-            index = 81
+            index = CONFIG_PY5
 
 
             ' Same layout as the Chinese branch: 81 type, 82 address, 83 CAN baud rate, 84
@@ -473,7 +473,7 @@ Module Initial_Value
         InitConfig(index + 21) = 0
 
         '--------------------1-------------------------
-        index = 22
+        index = CONFIG_PY1
         ' Offsets 0 to 2 are the CT primary, full-load current and full power rating, in the order
         ' GetName lists them.
         InitConfig(index + 0) = 500
@@ -506,7 +506,7 @@ Module Initial_Value
         InitConfig(index + 25) = 0
         InitConfig(index + 26) = 0
         '--------------------2-------------------------
-        index = 49
+        index = CONFIG_PY2
         InitConfig(index + 0) = 500
         ' Frequency triples follow the voltage pattern, warn then trip for over- and
         ' under-frequency, each with its own enable.
@@ -526,8 +526,8 @@ Module Initial_Value
         InitConfig(index + 14) = 0
         InitConfig(index + 15) = 0
         '--------------------3-------------------------
-        index = 65
-        index = 65
+        index = CONFIG_PY3
+        index = CONFIG_PY4
         ' All 16 output slots (65 to 80) default to 0.
         For i As Integer = 0 To 3
             InitConfig(index + 4 * i + 0) = 0
@@ -536,7 +536,7 @@ Module Initial_Value
             InitConfig(index + 4 * i + 3) = 0
         Next
         '--------------------4-------------------------
-        index = 81
+        index = CONFIG_PY5
         InitConfig(index + 0) = 0
         InitConfig(index + 1) = 1
         InitConfig(index + 2) = 0

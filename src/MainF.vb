@@ -86,16 +86,16 @@ Module MainF
                 If Not (ModConfig(i) = IndataConfig(i)) And Not (CancelFlag = 0) Then
                     ' Index ranges map to register blocks; for example, i = 30 goes to 1208, i =
                     ' 50 to 1101, i = 70 to 1405 and i = 85 to 1304.
-                    If i < 22 Then
-                        Para_Reg = 1000 + i
-                    ElseIf i < 49 Then
-                        Para_Reg = 1200 + i - 22
-                    ElseIf i < 65 Then
-                        Para_Reg = 1100 + i - 49
-                    ElseIf i < 81 Then
-                        Para_Reg = 1400 + i - 65
-                    ElseIf i < 91 Then
-                        Para_Reg = 1300 + i - 81
+                    If i < CONFIG_PY1 Then
+                        Para_Reg = VoltAddr + i
+                    ElseIf i < CONFIG_PY2 Then
+                        Para_Reg = CurrentAddr + i - CONFIG_PY1
+                    ElseIf i < CONFIG_PY3 Then
+                        Para_Reg = FreqAddr + i - CONFIG_PY2
+                    ElseIf i < CONFIG_PY5 Then
+                        Para_Reg = OutputAddr + i - CONFIG_PY4
+                    ElseIf i < CONFIG_PY6 Then
+                        Para_Reg = ModuleAddr + i - CONFIG_PY5
                     Else
                         Result = True
                     End If
@@ -161,7 +161,7 @@ Module MainF
 
                 If ComCmd.RModeConfig = False Then Exit Sub
                 ' One register at 1000 is read before the full configuration read.
-                If ReadWriteData(ModAddr, 3, 1000, 1, 0) = False Then
+                If ReadWriteData(ModAddr, 3, VoltAddr, 1, 0) = False Then
                     WorkNum = 0
                     Exit Sub
                 End If
@@ -178,7 +178,7 @@ Module MainF
             Case 3
                 ' 92 registers from address 0 fill RealTimeData(0 To 91); the first 9 are also
                 ' kept in BitData.
-                If ReadWriteData(ModAddr, 3, 0, 92, 0) = False Then
+                If ReadWriteData(ModAddr, 3, JianKong_Addr, RealData_PY1, 0) = False Then
                     WorkNum = 0
                     Exit Sub
                 Else
@@ -197,7 +197,7 @@ Module MainF
                     Case 1179648, 1183744
                         ' For these two tree tags the 23 registers from 9000 are read into
                         ' JZSJData(0 To 22).
-                        If ReadWriteData(ModAddr, 3, 9000, 23, 0) = False Then
+                        If ReadWriteData(ModAddr, 3, CompanyJZAddr, CompanyJZ.总数, 0) = False Then
                             WorkNum = 0
                         Else
                             For i = 0 To 22
