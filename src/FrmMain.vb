@@ -604,9 +604,8 @@ Partial Public Class FrmMain
     End Sub
 
     Private Sub ToolStripButton8_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripButton8.Click, 写入配置WToolStripMenuItem.Click
-        Dim IsOk As Short = MsgBox(Common.Info(info_Text.确认将配置写入模块_非专业人员请勿操作), MsgBoxStyle.Exclamation + MsgBoxStyle.OkCancel, Common.Info(info_Text.警告))
-        ' 1 is the value of MsgBoxResult.Ok.
-        If IsOk = 1 Then
+        Dim IsOk As MsgBoxResult = MsgBox(Common.Info(info_Text.确认将配置写入模块_非专业人员请勿操作), MsgBoxStyle.Exclamation + MsgBoxStyle.OkCancel, Common.Info(info_Text.警告))
+        If IsOk = MsgBoxResult.Ok Then
             ComCmd.WConfig = True
             WorkNum = 5
         End If
