@@ -1369,9 +1369,9 @@ Partial Public Class FrmMain
         If InitValue(0) = "HMP300" Then
             ' Rounds up with -Int(-x), using a fixed 92 (HMP300: the type line and 91 values) or
             ' 40 lines. Example: 92 / 112 = 0.82, giving 1 page.
-            totalPages = CUInt(-Int(Val(-92) / linesPerPage))
+            totalPages = CUInt(-Int(-92 / linesPerPage))
         Else
-            totalPages = CUInt(-Int(Val(-40) / linesPerPage))
+            totalPages = CUInt(-Int(-40 / linesPerPage))
         End If
         PageNum += 1
         '打印边框，页眉和页脚   

@@ -66,14 +66,14 @@ Public Class Frm_Current
 
     Private Sub WriteValue()
         Try
-            ' CUShort throws if a value falls outside 0–65535. Registers assigned before the
-            ' failing one keep their new values.
-            Define.IndataConfig(Start_Add + 1) = CUShort(MyControl1.CTrackValue) : Define.IndataConfig(Start_Add + 0) = CUShort(MyControl2.CTrackValue)
-            Define.IndataConfig(Start_Add + 6) = CUShort(MyControl101.CTrackValue) : Define.IndataConfig(Start_Add + 7) = CUShort(MyControl102.CTrackValue)
-            Define.IndataConfig(Start_Add + 9) = CUShort(MyControl103.CTrackValue) : Define.IndataConfig(Start_Add + 10) = CUShort(MyControl104.CTrackValue)
+            ' A value outside 0–65535 throws. Registers assigned before the failing one keep
+            ' their new values.
+            Define.IndataConfig(Start_Add + 1) = MyControl1.CTrackValue : Define.IndataConfig(Start_Add + 0) = MyControl2.CTrackValue
+            Define.IndataConfig(Start_Add + 6) = MyControl101.CTrackValue : Define.IndataConfig(Start_Add + 7) = MyControl102.CTrackValue
+            Define.IndataConfig(Start_Add + 9) = MyControl103.CTrackValue : Define.IndataConfig(Start_Add + 10) = MyControl104.CTrackValue
 
             ' The enable flag is stored as 1 or 0.
-            Define.IndataConfig(Start_Add + 5) = CUShort(IIf(CheckBox101.Checked, 1, 0)) : Define.IndataConfig(Start_Add + 8) = CUShort(IIf(CheckBox102.Checked, 1, 0))
+            Define.IndataConfig(Start_Add + 5) = IIf(CheckBox101.Checked, 1, 0) : Define.IndataConfig(Start_Add + 8) = IIf(CheckBox102.Checked, 1, 0)
 
         Catch ex As Exception
             MsgBox(Me.Text & "   " & Common.Info(ParaSet.info_Text.读取配置数据错误))

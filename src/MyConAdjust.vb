@@ -193,7 +193,7 @@ Public Class MyConAdjust
         Set(ByVal value As Long)
             _trackValue = value
             TrackBar1.Value = _trackValue
-            NumericUpDown1.Value = CDbl(TrackBar1.Value) / _ntScale
+            NumericUpDown1.Value = TrackBar1.Value / _ntScale
             If _cViewStyle = CVType.正常显示 Then
                 Label3.Text = Format(NumericUpDown1.Value, _strFomat) & _cUnit
             ElseIf _cViewStyle = CVType.百分比显示 Then
@@ -340,7 +340,7 @@ Public Class MyConAdjust
         Label3.Text = _cView
 
         'numBow控件初始化
-        NumericUpDown1.Increment = CType(_numIncrement, Decimal)
+        NumericUpDown1.Increment = _numIncrement
         NumericUpDown1.DecimalPlaces = _numPoint
 
         '置范围标签属性
@@ -368,7 +368,7 @@ Public Class MyConAdjust
             ' The number box value times the scale is rounded to an Integer for the slider. With
             ' scale 10, the value 2.35 becomes 24. A result outside the slider limits throws, and
             ' that is reported in a message box.
-            TrackBar1.Value = CType(NumericUpDown1.Value * _ntScale, Integer)
+            TrackBar1.Value = NumericUpDown1.Value * _ntScale
             If _cViewStyle = CVType.正常显示 Then
                 Label3.Text = Format(NumericUpDown1.Value, _strFomat) & _cUnit
             ElseIf _cViewStyle = CVType.百分比显示 Then
@@ -392,7 +392,7 @@ Public Class MyConAdjust
             ' first. No event follows when the number box already holds that value.
             '滑块的实际值记录
             _trackValue = TrackBar1.Value
-            NumericUpDown1.Value = CDbl(TrackBar1.Value) / _ntScale
+            NumericUpDown1.Value = TrackBar1.Value / _ntScale
         Catch myExc As Exception
             MsgBox(myExc.ToString())
         End Try

@@ -356,7 +356,7 @@ Partial Public Class MyControl
     '将秒转换为中文时间
     Private Function DisTime(ByVal Sec As Double, Optional ByVal multiple As Decimal = 1) As String
         Dim tem As Decimal
-        tem = CDec(multiple * Sec)
+        tem = multiple * Sec
         If tem < 60 Then
             DisTime = CStr(tem) + "s"
         ElseIf tem < 3600 Then
