@@ -524,7 +524,6 @@ Rw_End:
     End Function
     Public Function AlarmLogName(ByVal num As Byte, ByVal Num1 As Byte) As String
 
-        Dim str As String = ""
         Select Case num
             Case 4 '报警数据
                 ' Alarm names are action names offset by &H10.
@@ -611,11 +610,8 @@ Rw_End:
         Dim FlNum As Short
         Dim FilePath As String
         Dim tmp As String = ""
-        Dim EndNote As Short = 0
         Dim WordSwich As Boolean = False
         Dim ReadEnd As Boolean
-
-        Dim Access(12) As String
 
         Try
             FilePath = Application.StartupPath & "\fonts.h"

@@ -41,7 +41,6 @@ Partial Public Class FrmMain
         Dim j As UShort = 0
         Dim Config_Str As String = ""
         Dim HMP300config As UShort = 0
-        Dim RPU560config As UShort = 0
         openFileDlg.Filter = "config.hgm|*.hgm"
         openFileDlg.InitialDirectory = IO.Directory.GetCurrentDirectory
         If openFileDlg.ShowDialog(Me) = Windows.Forms.DialogResult.OK Then
@@ -1053,8 +1052,7 @@ Partial Public Class FrmMain
     ''' partial value is returned.
     ''' </summary>
     Function GetPage(ByVal WebUrl As String) As String
-        Dim url As String = WebUrl
-        Dim uUrl As New Uri(url)
+        Dim uUrl As New Uri(WebUrl)
         Dim RegexStr As String = "soft/shuomingshu/SCM101(.*?).rar" & Chr(34)
         Dim RegexStr1 As String = "soft/shuomingshu/SCM101"
         Dim verRegex As Regex = New Regex(RegexStr, RegexOptions.Multiline)
@@ -1136,7 +1134,6 @@ Partial Public Class FrmMain
     End Sub
 
     Private Sub printButton_Click()
-        Dim printStr As String = ""
         Dim ConfigFile_print As Integer
 
         Dim temp As String
@@ -1348,8 +1345,6 @@ Partial Public Class FrmMain
             MsgBox(Common.Info(info_Text.打印发生错误))
         End Try
     End Sub
-
-    Private streamToPrintTemp As StreamReader
 
     Private Sub pd_PrintPage(ByVal sender As Object, ByVal ev As System.Drawing.Printing.PrintPageEventArgs)
         Dim linesPerPage As UInteger = 0

@@ -16,8 +16,6 @@ Public Class Frm_Calibrate_VoltCurrent
     End Structure
     Dim RXishu As ReadXishu
 
-    Dim flag1 As Byte = 0
-
     Private Sub Frm_Calibrate_MultiSet_FormClosed(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosedEventArgs) Handles Me.FormClosed
         ' The timer is stopped so Tick does not run against a closed form.
         TmrDisplay.Enabled = False

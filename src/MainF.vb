@@ -66,7 +66,6 @@ Module MainF
         Return Res
     End Function
     Private Sub Config_string_addr_init()
-        Dim Addr As UShort = 0
     End Sub
 
     ''' <summary>
