@@ -16,13 +16,13 @@ Public Class Frm_Calibrate_VoltCurrent
     End Structure
     Dim RXishu As ReadXishu
 
-    Private Sub Frm_Calibrate_MultiSet_FormClosed(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosedEventArgs) Handles Me.FormClosed
+    Private Sub Frm_Calibrate_VoltCurrent_FormClosed(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosedEventArgs) Handles Me.FormClosed
         ' The timer is stopped so Tick does not run against a closed form.
         TmrDisplay.Enabled = False
         Define.WorkNum = 2
     End Sub
 
-    Private Sub Frm_Calibrate_MultiSet_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub Frm_Calibrate_VoltCurrent_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         LoadData()
     End Sub
 

@@ -5,7 +5,7 @@ Public Class Frm_Current
     ''' </summary>
     Dim Start_Add As Integer = CONFIG_PY1 'Start address
 
-    Private Sub Frm_Load_EnabledChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.EnabledChanged
+    Private Sub Frm_Current_EnabledChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.EnabledChanged
         ' Flag 1 reloads the controls from the table and flag 2 stores them back. The flag is
         ' cleared afterwards, so the next enable change does nothing unless a new request is set.
         If (Define.ReadWriteFlag = 1) Then
@@ -16,12 +16,12 @@ Public Class Frm_Current
 
         Define.ReadWriteFlag = 0
     End Sub
-    Private Sub Frm_Load_FormClosed(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosedEventArgs) Handles Me.FormClosed
+    Private Sub Frm_Current_FormClosed(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosedEventArgs) Handles Me.FormClosed
         ' Closing the form copies the edits into the shared table.
         WriteValue()
 
     End Sub
-    Private Sub Frm_Load_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Load
+    Private Sub Frm_Current_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Load
         Language_Translate() : ReadValue()
     End Sub
 

@@ -5,7 +5,7 @@ Public Class Frm_Freq
     ''' to 61.
     ''' </summary>
     Dim Start_Add As Integer = CONFIG_PY2 '起始地址
-    Private Sub Frm_Load_EnabledChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.EnabledChanged
+    Private Sub Frm_Freq_EnabledChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.EnabledChanged
         ' A flag of 1 loads and 2 saves. The flag is cleared afterwards, so a later enable change
         ' does nothing until the flag is set again.
         If (Define.ReadWriteFlag = 1) Then '读
@@ -19,14 +19,14 @@ Public Class Frm_Freq
     ''' <summary>
     ''' Closing the form always saves the current values to the table.
     ''' </summary>
-    Private Sub Frm_Load_FormClosed(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosedEventArgs) Handles Me.FormClosed
+    Private Sub Frm_Freq_FormClosed(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosedEventArgs) Handles Me.FormClosed
         '***************************************************
         WriteValue() '写值
         '***************************************************
     End Sub
 
     
-    Private Sub Frm_Load_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Load
+    Private Sub Frm_Freq_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Load
         '***************************************************
         Call Language_Translate() '语言翻译
         Call ReadValue() '读值

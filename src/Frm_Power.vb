@@ -8,7 +8,7 @@ Public Class Frm_Power
     ''' <summary>
     ''' Enabling or disabling the form acts as a command: flag 1 reloads and flag 2 saves.
     ''' </summary>
-    Private Sub Frm_Load_EnabledChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.EnabledChanged
+    Private Sub Frm_Power_EnabledChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.EnabledChanged
         If Define.ReadWriteFlag = 1 Then
             Call ReadValue()
         ElseIf Define.ReadWriteFlag = 2 Then
@@ -17,11 +17,11 @@ Public Class Frm_Power
         ' The flag is cleared after any change, so each request runs at most once.
         Define.ReadWriteFlag = 0
     End Sub
-    Private Sub Frm_Load_FormClosed(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosedEventArgs) Handles MyBase.FormClosed
+    Private Sub Frm_Power_FormClosed(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosedEventArgs) Handles MyBase.FormClosed
         ' Closing always saves the current values, even without a save request.
         Call WriteValue()
     End Sub
-    Private Sub Frm_Load_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub Frm_Power_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Call Language_Translate()
         Call ReadValue()
     End Sub

@@ -2,7 +2,7 @@ Public Class Frm_Volt
     Dim Start_Add As Int32 = 0
 
     '父窗体修改控件可见性，执行此过程，将子窗体数据读取显示，实现实时更新
-    Private Sub Frm_Gens_EnabledChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.EnabledChanged
+    Private Sub Frm_Volt_EnabledChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.EnabledChanged
         If ReadWriteFlag = 1 Then
             ReadValue()
         ElseIf ReadWriteFlag = 2 Then
@@ -15,13 +15,13 @@ Public Class Frm_Volt
 
 
     '窗体关闭时
-    Private Sub Frm_Gens_FormClosed(ByVal sender As System.Object, ByVal e As System.Windows.Forms.FormClosedEventArgs) Handles Me.FormClosed
+    Private Sub Frm_Volt_FormClosed(ByVal sender As System.Object, ByVal e As System.Windows.Forms.FormClosedEventArgs) Handles Me.FormClosed
         '将本窗体数据写到共享数据区
         WriteValue()
     End Sub
 
     '窗体载入
-    Private Sub Frm_Gens_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub Frm_Volt_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
         ' Items are cleared first so a reload does not duplicate them. They must be filled before
         ' ReadValue sets SelectedIndex.
         ComboBox1.Items.Clear()
