@@ -135,7 +135,7 @@ err_Init:
         Dim WriteBuff() As Byte, LengCount As UInt16, I As UInt16, X As UInt16, DataNum As UInt16 = 0
         Dim Lengtemp As UInt16 = 0, bz As Byte = 3
         Dim ReTry As Byte = 3 '校验失败重试次数
-        Dim data As UInt16 = 0
+        Dim BaseIndex As UInt16 = 0
         On Error GoTo Rw_End
         Com_Hold = True
         Do
@@ -267,7 +267,7 @@ err_Init:
                     Application.DoEvents()
                 Next
                 '16进制转换为10进制
-                data = 0
+                BaseIndex = 0
 
                 If (WriteBuff(ByteNum - 2) = CRCL) And (WriteBuff(ByteNum - 1) = CRCH) Then
                     If ComCmd.RConfig Or ComCmd.RModeConfig Then
@@ -280,31 +280,31 @@ err_Init:
 
                         Select Case StartAddr
                             Case VoltAddr '1000---->0
-                                data = 0
+                                BaseIndex = 0
                             Case CurrentAddr '1200---->22
-                                data = CONFIG_PY1
+                                BaseIndex = CONFIG_PY1
                             Case FreqAddr '1100---->49
-                                data = CONFIG_PY2
+                                BaseIndex = CONFIG_PY2
                             Case OutputAddr '1400--->65
-                                data = CONFIG_PY4
+                                BaseIndex = CONFIG_PY4
                             Case ModuleAddr '1300---->81
-                                data = CONFIG_PY5
+                                BaseIndex = CONFIG_PY5
 
                             Case Else
                                 ReDim Preserve InData(ByteNum - 1)
-                                data = 0
+                                BaseIndex = 0
                         End Select
                     Else
                         ' Display reads use InData(0 to 397), so one request series fills at most
                         ' 398 words.
                         ReDim Preserve InData(397)    '显示数据最多为398
-                        data = 0
+                        BaseIndex = 0
                     End If
 
                     For X = 0 To DataNum - 1 Step 2
                         ' The registers arrive high byte first.
-                        InData(data + X \ 2 + Lengtemp) = WriteBuff(X + bz)
-                        InData(data + X \ 2 + Lengtemp) = (InData(data + X \ 2 + Lengtemp) << 8) + WriteBuff(X + bz + 1)
+                        InData(BaseIndex + X \ 2 + Lengtemp) = WriteBuff(X + bz)
+                        InData(BaseIndex + X \ 2 + Lengtemp) = (InData(BaseIndex + X \ 2 + Lengtemp) << 8) + WriteBuff(X + bz + 1)
                     Next
                     ReadWriteData = True
                 End If
@@ -737,7 +737,7 @@ Rw_End:
     Public Sub ReadInitValue()
         Dim tmp As String = ""
         Dim FilePath As String
-        Dim Baud As Byte, FlNum As Integer
+        Dim i As Byte, FlNum As Integer
         FilePath = Application.StartupPath & "\Init.ini"
         '如果无此文件,用默认值
         If Not File.Exists(FilePath) Then
@@ -762,8 +762,8 @@ Rw_End:
                     ' shifts every later slot. A line without "=" is kept whole.
                     Input(FlNum, tmp)
                     tmp = tmp.Substring(tmp.IndexOf("=") + 1)
-                    InitValue(Baud) = tmp
-                    Baud += 1
+                    InitValue(i) = tmp
+                    i += 1
                 Loop
                 FileClose(FlNum)
                 '默认口令
@@ -1011,24 +1011,24 @@ Rw_End:
     '除去非法字符
     Public Function Str_sd(ByVal Name_Costom As String, Optional ByVal Display_Bool As Boolean = True) As String
         Dim i As Integer
-        Dim str1 As String = ""
-        Dim str2 As String = ""
-        Dim str3 As String = ""
+        Dim Str_Char As String = ""
+        Dim Str_Missing As String = ""
+        Dim Str_Kept As String = ""
         For i = 1 To Len(Name_Costom)
-            str1 = Mid(Name_Costom, i, 1)
-            If str1 = "" Then
-            ElseIf Asc(str1) < 0 Or Asc(str1) > 128 Then '得到中文字符 Basic默认为Unicode编码 
-                If InStr(StrWord, str1, CompareMethod.Text) = 0 Then
-                    str2 = str2 & str1
+            Str_Char = Mid(Name_Costom, i, 1)
+            If Str_Char = "" Then
+            ElseIf Asc(Str_Char) < 0 Or Asc(Str_Char) > 128 Then '得到中文字符 Basic默认为Unicode编码 
+                If InStr(StrWord, Str_Char, CompareMethod.Text) = 0 Then
+                    Str_Missing = Str_Missing & Str_Char
                 Else
-                    str3 = str3 & str1
+                    Str_Kept = Str_Kept & Str_Char
                 End If
             Else
-                str3 = str3 & str1
+                Str_Kept = Str_Kept & Str_Char
             End If
         Next
-        If Len(str2) > 0 And Display_Bool Then MsgBox(" <" & str2 & ">" & Info(info_Text.字符不存在_请选用其它字符), MsgBoxStyle.Information)
-        Return str3
+        If Len(Str_Missing) > 0 And Display_Bool Then MsgBox(" <" & Str_Missing & ">" & Info(info_Text.字符不存在_请选用其它字符), MsgBoxStyle.Information)
+        Return Str_Kept
     End Function
 #End Region
 

@@ -35,12 +35,12 @@ Partial Public Class FrmMain
     Private Sub OpenFile(ByVal sender As Object, ByVal e As System.EventArgs) Handles OpenToolStripButton.Click, OpenToolStripMenuItem.Click
         Dim openFileDlg As New OpenFileDialog
         Dim Tag As String = ""
-        Dim result As Integer
+        Dim FlNum As Integer
         Dim MValue As Double
         Dim i As UShort = 0
         Dim j As UShort = 0
         Dim Config_Str As String = ""
-        Dim HMP300config As UShort = 0
+        Dim VerLine As UShort = 0
         openFileDlg.Filter = "config.hgm|*.hgm"
         openFileDlg.InitialDirectory = IO.Directory.GetCurrentDirectory
         If openFileDlg.ShowDialog(Me) = Windows.Forms.DialogResult.OK Then
@@ -56,12 +56,12 @@ Partial Public Class FrmMain
             ToolStripLabel4.Visible = True
 
             Try
-                result = FreeFile()
+                FlNum = FreeFile()
                 ' FileSystem.Input reads one comma- or line-delimited field per call, so a value
                 ' that contains a comma is split into two entries.
-                FileSystem.FileOpen(result, filepath, OpenMode.Input)
-                While Not EOF(result)
-                    FileSystem.Input(result, Config_Str)
+                FileSystem.FileOpen(FlNum, filepath, OpenMode.Input)
+                While Not EOF(FlNum)
+                    FileSystem.Input(FlNum, Config_Str)
                     ' Keeps the text after "= ", so the header lines must be written as "name =
                     ' value" with one space after the equals sign, as SaveFile does. A line
                     ' without "=" loses its first character here.
@@ -73,27 +73,27 @@ Partial Public Class FrmMain
                         Exit While
                     End If
                 End While
-                ' A readable "Ver" line makes HMP300config 1, so the data pass skips two entries
+                ' A readable "Ver" line makes VerLine 1, so the data pass skips two entries
                 ' (version and type). Without one it stays 0 and only the type line is skipped.
                 ' Example: "File version = Ver1.0" gives "Ver1.0", Mid(4,3) = "1.0", Val = 1.0.
                 If MValue > 0 Then
-                    HMP300config += 1
+                    VerLine += 1
                 End If
 
-                FileClose(result)
+                FileClose(FlNum)
                 If Tag = "HMP300" Then
                     InitValue(0) = Tag
                     HSM300MenuItem.Checked = True
                     RPU560MenuItem.Checked = False
 
-                    result = FreeFile()
-                    FileSystem.FileOpen(result, filepath, OpenMode.Input)
-                    While Not EOF(result)
-                        FileSystem.Input(result, Config_Str)
+                    FlNum = FreeFile()
+                    FileSystem.FileOpen(FlNum, filepath, OpenMode.Input)
+                    While Not EOF(FlNum)
+                        FileSystem.Input(FlNum, Config_Str)
                         Config_Str = Config_Str.Substring(Config_Str.IndexOf("=") + 1)
-                        ' j counts the skipped header entries. With HMP300config = 1 the first two
+                        ' j counts the skipped header entries. With VerLine = 1 the first two
                         ' entries only raise j, and data starts at the third.
-                        If j > HMP300config Then
+                        If j > VerLine Then
                             ' Only the first 91 values are kept. Extra entries are still counted
                             ' in i but dropped.
                             If i < CONFIG_PYMAX Then
@@ -105,7 +105,7 @@ Partial Public Class FrmMain
                         End If
                     End While
 
-                    FileClose(result)
+                    FileClose(FlNum)
                     ' ReadWriteFlag is set before Enabled is toggled, so anything reacting to the
                     ' child form's EnabledChanged sees the new flag. Off then on leaves the form
                     ' enabled.
@@ -119,12 +119,12 @@ Partial Public Class FrmMain
                     InitValue(0) = Tag
                     HSM300MenuItem.Checked = False
                     RPU560MenuItem.Checked = True
-                    result = FreeFile()
-                    FileSystem.FileOpen(result, filepath, OpenMode.Input)
-                    While Not EOF(result)
-                        FileSystem.Input(result, Config_Str)
+                    FlNum = FreeFile()
+                    FileSystem.FileOpen(FlNum, filepath, OpenMode.Input)
+                    While Not EOF(FlNum)
+                        FileSystem.Input(FlNum, Config_Str)
                         Config_Str = Config_Str.Substring(Config_Str.IndexOf("=") + 1)
-                        If j > HMP300config Then
+                        If j > VerLine Then
                             If i < CONFIG_PYMAX Then
                                 ' RPU560 values go into IndataConfig from index 91 upward, so the
                                 ' two models share one array without overlap.
@@ -136,7 +136,7 @@ Partial Public Class FrmMain
                         End If
                     End While
 
-                    FileClose(result)
+                    FileClose(FlNum)
                     ReadWriteFlag = 1
                     fr.Enabled = False
                     fr.Enabled = True
@@ -144,14 +144,14 @@ Partial Public Class FrmMain
                     RPU560MenuItem.PerformClick()
                 Else
                     MsgBox(Common.Info(info_Text.文件类型错误), MsgBoxStyle.Exclamation, Common.Info(info_Text.提示))
-                    FileClose(result)
+                    FileClose(FlNum)
                 End If
 
                 Display_Output_Costom = False
             Catch
                 Display_Output_Costom = False
                 MsgBox(Common.Info(info_Text.打开文件时出错), MsgBoxStyle.Exclamation, Common.Info(info_Text.提示))
-                FileClose(result)
+                FileClose(FlNum)
             End Try
         End If
     End Sub
@@ -582,16 +582,16 @@ Partial Public Class FrmMain
     End Sub
 
     Sub OpenHelp()
-        Dim ddd As String = ""
+        Dim HelpFile As String = ""
         ' Any language value other than 0 uses the English help file.
         If InitValue(1) = 0 Then
-            ddd = Application.StartupPath & "\Help_CN.chm"
+            HelpFile = Application.StartupPath & "\Help_CN.chm"
         ElseIf InitValue(1) = 1 Then
-            ddd = Application.StartupPath & "\Help_US.chm"
+            HelpFile = Application.StartupPath & "\Help_US.chm"
         Else
-            ddd = Application.StartupPath & "\Help_US.chm"
+            HelpFile = Application.StartupPath & "\Help_US.chm"
         End If
-        Help.ShowHelp(Me, ddd)
+        Help.ShowHelp(Me, HelpFile)
     End Sub
 
     Private Sub ToolStripButton9_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripButton9.Click, 读取配置RToolStripMenuItem.Click
@@ -998,11 +998,11 @@ Partial Public Class FrmMain
 
     Private Sub 在线更新ToolStripMenuItem_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles 在线更新ToolStripMenuItem.Click
         Dim block As MsgBoxResult
-        Dim vb As String = My.Application.Info.Version.ToString()
+        Dim AppVersion As String = My.Application.Info.Version.ToString()
         If My.Computer.Network.IsAvailable Then
             ' NetErr is set by GetPage, so it can only be checked after this call.
             Dim verStr As String = Me.GetPage("http://www.vendor.example/ziliao.html")
-            Dim Version1 As String = vb.Replace(".", "")
+            Dim Version1 As String = AppVersion.Replace(".", "")
             If NetErr Then
                 MsgBox(Common.Info(info_Text.网络检测失败))
                 Exit Sub
@@ -1415,7 +1415,7 @@ Partial Public Class FrmMain
         End If
     End Sub
 
-#Region "121"
+#Region "侧边栏显示与隐藏"
 
     ''' <summary>
     ''' tools_bool True means the side panel is collapsed to a 22-pixel strip. Panel1_With keeps the
