@@ -68,7 +68,6 @@ Partial Public Class MyControl
             Label4.Text = _cRange
         End Set
     End Property
-    Private _cShow As String = "0"
 
 
     Private _numMax As Double = 100
